@@ -1,0 +1,53 @@
+Partial Class frmCALRAZOCfg
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents cFrame_05 As GroupBox
+    Public WithEvents cLeer As Button
+    Public WithEvents txtStatus2 As TextBox
+    Public WithEvents cLabel_06 As Label
+    Public WithEvents cmdApplyCfg As Button
+    Public WithEvents _SSTab1_TabPage1 As TabPage
+    Public WithEvents cmdSetCfg_19 As Button
+    Public WithEvents eParCfg_18 As TextBox
+    Public WithEvents cmdSetCfg_18 As Button
+    Public WithEvents eParCfg_17 As TextBox
+    Public WithEvents cmdSetCfg_17 As Button
+    Public WithEvents eParCfg_16 As TextBox
+    Public WithEvents cmdSetCfg_16 As Button
+    Public WithEvents eParCfg_15 As TextBox
+    Public WithEvents cmdSetCfg_15 As Button
+    Public WithEvents eParCfg_14 As TextBox
+    Public WithEvents cmdSetCfg_14 As Button
+    Public WithEvents eParCfg_13 As TextBox
+    Public WithEvents cmdSetCfg_13 As Button
+    Public WithEvents eParCfg_12 As TextBox
+    Public WithEvents cmdSetCfg_12 As Button
+    Public WithEvents eParCfg_11 As TextBox
+    Public WithEvents cmdSetCfg_11 As Button
+    Public WithEvents eParCfg_10 As TextBox
+    Public WithEvents cmdSetCfg_10 As Button
+    Public WithEvents eParCfg_09 As TextBox
+    Public WithEvents cmdSetCfg_09 As Button
+    Public WithEvents eParCfg_08 As TextBox
+    Public WithEvents cmdSetCfg_08 As Button
+    Public WithEvents eParCfg_07 As TextBox
+    Public WithEvents cmdFacCfg As Button
+    Public WithEvents cmdSetCfg_07 As Button
+    Public WithEvents eParCfg_06 As TextBox
+    Public WithEvents cmdSetCfg_06 As Button
+    Public WithEvents eParCfg_05 As TextBox
+    Public WithEvents cmdSetCfg_05 As Button
+    Public WithEvents eParCfg_04 As TextBox
+    Public WithEvents cmdSetCfg_04 As Button
+    Public WithEvents eParCfg_03 As TextBox
+    Public WithEvents cmdSetCfg_03 As Button
+    Public WithEvents eParCfg_02 As TextBox
+    Public WithEvents cmdSetCfg_02 As Button
+    Public WithEvents eParCfg_01 As TextBox
+    Public WithEvents cmdSetCfg_01 As Button
+    Public WithEvents lParCfg_30 As Label
+    Public WithEvents lParCfg_29 As Label
+    Public WithEvents lParCfg_28 As Label
+    Public WithEvents lParCfg_27 As Label
+    Public WithEvents lParCfg_26 As Label
+End Class

@@ -1,0 +1,212 @@
+Option Explicit On
+Imports System
+Imports KNET
+Partial Friend Class frmCALRAZOCfg
+	Inherits System.Windows.Forms.Form
+	
+	' Constantes base de textos de misceláneos
+	Private Const INI_MIS_LABEL As Integer = 285
+	Private Const INI_MIS_FRAME As Integer = 300
+	Private Const INI_MIS_TAB As Integer = 310
+	Private Const INI_MIS_CMD As Integer = 315
+	Private Const INI_MIS_TIP_CMD As Integer = 345
+	Private Const INI_MIS_TIP_EDIT As Integer = 365
+    ''' <summary>
+    ''' Thirty parameter labels use messages 380 to 409, so the next block cannot start below 410.
+    ''' </summary>
+    Private Const INI_MIS_PAR As Integer = 380
+    ''' <summary>
+    ''' Thirty parameter tooltips use messages 415 to 444.
+    ''' </summary>
+    Private Const INI_MIS_TIP_PAR As Integer = 415
+
+    'variable para llamar la forma principal
+    Private frmDemo As form1
+	' Botones deshabilitados?
+	Private m_bEnButtons As Boolean
+	
+    ' Objeto tool tips
+	Private m_oToolTip As System.Windows.Forms.ToolTip
+
+	''' <summary>
+	''' Requires frmDemo and m_oToolTip to be set before the call, since every text and tooltip is
+	''' read from or attached through them.
+	''' </summary>
+	Private Sub IniMis()
+		Dim nInd As Short
+        Dim sTamInd As String
+		' Titulo de la ventana
+		Text = frmDemo.GetMis(280)
+		
+		'Labels de los campos de configuracion
+        cLabel_00.Text = frmDemo.GetMis(INI_MIS_LABEL)
+		' Labels take consecutive messages after INI_MIS_LABEL, 285 for label 00 through 295 for
+		' label 10.
+		cLabel_01.Text = frmDemo.GetMis(286)
+		cLabel_02.Text = frmDemo.GetMis(287)
+		cLabel_03.Text = frmDemo.GetMis(288)
+		cLabel_04.Text = frmDemo.GetMis(289)
+		cLabel_05.Text = frmDemo.GetMis(290)
+		cLabel_06.Text = frmDemo.GetMis(291)
+		cLabel_07.Text = frmDemo.GetMis(292)
+		cLabel_08.Text = frmDemo.GetMis(293)
+		cLabel_09.Text = frmDemo.GetMis(294)
+		cLabel_10.Text = frmDemo.GetMis(295)
+		
+		' Textos de los frames
+        cFrame_00.Text = frmDemo.GetMis(INI_MIS_FRAME)
+        ' Frames follow INI_MIS_FRAME in order, 300 for frame 00 through 305 for frame 05.
+        cFrame_01.Text = frmDemo.GetMis(301)
+        cFrame_02.Text = frmDemo.GetMis(302)
+        cFrame_03.Text = frmDemo.GetMis(303)
+        cFrame_04.Text = frmDemo.GetMis(304)
+        cFrame_05.Text = frmDemo.GetMis(305)
+		
+		'Pestañas
+		SSTab1.TabPages.Item(0).Text = frmDemo.GetMis(INI_MIS_TAB)
+		' The tab control must have at least three pages, or these indexes raise
+		' ArgumentOutOfRangeException.
+		SSTab1.TabPages.Item(1).Text = frmDemo.GetMis(311)
+		SSTab1.TabPages.Item(2).Text = frmDemo.GetMis(312)
+		
+		' Botones
+		cmdGetCfg.Text = frmDemo.GetMis(INI_MIS_CMD)
+		' Buttons take consecutive messages after INI_MIS_CMD, 315 through 326.
+		cmdFacCfg.Text = frmDemo.GetMis(316)
+		cmdApplyCfg.Text = frmDemo.GetMis(317)
+		cSetSecurityLevel.Text = frmDemo.GetMis(318)
+		cmdActivateDigOut.Text = frmDemo.GetMis(319)
+		cmdSwitchDigOutOn.Text = frmDemo.GetMis(320)
+		cmdSwitchDigOutOff.Text = frmDemo.GetMis(321)
+		cmdActivateRelay.Text = frmDemo.GetMis(322)
+		cmdSwitchRelayOn.Text = frmDemo.GetMis(323)
+		cmdSwitchRelayOff.Text = frmDemo.GetMis(324)
+		cProgramar.Text = frmDemo.GetMis(325)
+		cLeer.Text = frmDemo.GetMis(326)
+		
+		' Asocia botones de configuracion
+		For nInd = 1 To 30
+			' Indexes run 1 to 30, and all thirty edit buttons share one caption.
+			GetButtonCfg(nInd).Text = frmDemo.GetMis(327)
+		Next nInd
+		
+		' Botones del cuadro de configuracion del nodo coordinador
+		cmdReadCfgRF.Text = frmDemo.GetMis(328)
+		cmdWriteCfgRF.Text = frmDemo.GetMis(329)
+		
+		' Tool tips
+		' Pestaña 0
+		m_oToolTip.SetToolTip(cmdGetCfg, frmDemo.GetMis(INI_MIS_TIP_CMD))
+		m_oToolTip.SetToolTip(cmdFacCfg, frmDemo.GetMis(346))
+		m_oToolTip.SetToolTip(cmdApplyCfg, frmDemo.GetMis(347))
+		m_oToolTip.SetToolTip(cSetSecurityLevel, frmDemo.GetMis(348))
+		m_oToolTip.SetToolTip(cmdActivateDigOut, frmDemo.GetMis(349))
+		m_oToolTip.SetToolTip(cmdSwitchDigOutOn, frmDemo.GetMis(350))
+		m_oToolTip.SetToolTip(cmdSwitchDigOutOff, frmDemo.GetMis(351))
+		m_oToolTip.SetToolTip(cmdActivateRelay, frmDemo.GetMis(352))
+		m_oToolTip.SetToolTip(cmdSwitchRelayOn, frmDemo.GetMis(353))
+		m_oToolTip.SetToolTip(cmdSwitchRelayOff, frmDemo.GetMis(354))
+		m_oToolTip.SetToolTip(cProgramar, frmDemo.GetMis(355))
+		m_oToolTip.SetToolTip(cLeer, frmDemo.GetMis(356))
+		' Botones de edicion
+		For nInd = 1 To 30
+			m_oToolTip.SetToolTip(GetButtonCfg(nInd), frmDemo.GetMis(357))
+		Next nInd
+		' Pestaña 2
+		m_oToolTip.SetToolTip(cmdReadCfgRF, frmDemo.GetMis(358))
+		m_oToolTip.SetToolTip(cmdWriteCfgRF, frmDemo.GetMis(359))
+		
+		' Edit boxes de credenciales
+		m_oToolTip.SetToolTip(eSecLevel, frmDemo.GetMis(INI_MIS_TIP_EDIT))
+		m_oToolTip.SetToolTip(eSecPass, frmDemo.GetMis(366))
+		
+		' Edit boxes de los canales de salida digital y relevadores
+		m_oToolTip.SetToolTip(txtOutNum, frmDemo.GetMis(367))
+		m_oToolTip.SetToolTip(txtOutTime, frmDemo.GetMis(368))
+		m_oToolTip.SetToolTip(txtRelNum, frmDemo.GetMis(369))
+		m_oToolTip.SetToolTip(txtRelTime, frmDemo.GetMis(370))
+		
+		' Cuadros de estado de la ultima configuracion aplicada
+		m_oToolTip.SetToolTip(txtStatus1, frmDemo.GetMis(371))
+		m_oToolTip.SetToolTip(txtStatus2, frmDemo.GetMis(372))
+		
+		' Cuadro de configuracion de nodo coordinador
+        m_oToolTip.SetToolTip(txtRF_Gan, frmDemo.GetMis(373))
+        m_oToolTip.SetToolTip(txtRF_TOut, frmDemo.GetMis(374))
+
+        ' Parameter n reads label message 380 + n - 1 and tooltip message 415 + n - 1, so n = 30
+        ' gives 409 and 444.
+        For nInd = 1 To 30
+            ' Textos de los labels que presentan los parametros
+            GetLabelCfg(nInd).Text = frmDemo.GetMis(INI_MIS_PAR + nInd - 1)
+            ' self documentation
+            m_oToolTip.SetToolTip(GetEditBoxCfg(nInd), frmDemo.GetMis(INI_MIS_TIP_PAR + nInd - 1))
+        Next nInd
+
+        ' This loop must run after the labels are filled, because the shading is decided from
+        ' their text.
+        For nInd = 1 To 30
+            ' Mid$ counts from 1, so this takes characters 5 to 7. A label shorter than that
+            ' yields a shorter string, which never matches and stays white.
+            sTamInd = Mid$(GetLabelCfg(nInd).Text, 5, 3)
+            If sTamInd = "RFU" Or sTamInd = "---" Then
+                ' A pale yellow box marks a parameter whose label shows RFU or "---" in that
+                ' position.
+                GetEditBoxCfg(nInd).BackColor = System.Drawing.ColorTranslator.FromOle(RGB(255, 255, 192))
+            Else
+                GetEditBoxCfg(nInd).BackColor = System.Drawing.ColorTranslator.FromOle(RGB(255, 255, 255))
+            End If
+        Next nInd
+	End Sub
+	
+	' Según la clave de acceso y la clave maestra del actual radiodemodulador decide si
+	' puede conectarse
+	Private Sub SetEnableButtons(ByRef bEnable As Boolean)
+		' Storing the flag alone does not enable anything. The buttons also depend on the main
+		' window's two flags.
+		m_bEnButtons = bEnable
+		EnableButtons()
+	End Sub
+	
+	Private Sub EnableButtons()
+		' Analizar las credenciales
+		Dim bEnable As Boolean
+	
+		' All three flags must be true. Or does not short-circuit, so frmDemo must be set even
+		' when m_bEnButtons is False.
+		If Not m_bEnButtons Or Not frmDemo.m_bEnableButtons Or Not frmDemo.m_bSetUpRD Then
+			bEnable = False
+		Else
+			bEnable = True
+		End If
+		
+		' Only buttons are switched. The text boxes stay editable either way.
+		cmdGetCfg.Enabled = bEnable
+		cmdFacCfg.Enabled = bEnable
+		cmdApplyCfg.Enabled = bEnable
+		cSetSecurityLevel.Enabled = bEnable
+		cmdActivateDigOut.Enabled = bEnable
+		cmdSwitchDigOutOn.Enabled = bEnable
+		cmdSwitchDigOutOff.Enabled = bEnable
+		cmdActivateRelay.Enabled = bEnable
+		cmdSwitchRelayOn.Enabled = bEnable
+		cmdSwitchRelayOff.Enabled = bEnable
+		
+		cProgramar.Enabled = bEnable
+		cLeer.Enabled = bEnable
+		' Botones de edicion
+		Dim nInd As Short
+		' The same thirty edit buttons that IniMis labels.
+		For nInd = 1 To 30
+			GetButtonCfg(nInd).Enabled = bEnable
+		Next nInd
+		
+		cmdReadCfgRF.Enabled = bEnable
+		cmdWriteCfgRF.Enabled = bEnable
+		
+	End Sub
+	
+	
+	Private Sub _SSTab1_TabPage0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _SSTab1_TabPage0.Click
+	End Sub
+End Class

@@ -1,0 +1,59 @@
+Partial Class frmCALRAZOCfg
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents eParCfg_30 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_30 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_29 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_29 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_28 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_28 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_27 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_27 As System.Windows.Forms.Button
+    Public WithEvents cmdBorrar As System.Windows.Forms.Button
+    Public WithEvents eParCfg_26 As System.Windows.Forms.TextBox
+    Public WithEvents txtInfoRef As System.Windows.Forms.Label
+    Public WithEvents _SSTab1_TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents cFrame_03 As System.Windows.Forms.GroupBox
+    Public WithEvents cmdActivateRelay As System.Windows.Forms.Button
+    Public WithEvents txtRelNum As System.Windows.Forms.TextBox
+    Public WithEvents txtRelTime As System.Windows.Forms.TextBox
+    Public WithEvents cmdSwitchRelayOn As System.Windows.Forms.Button
+    Public WithEvents cmdSwitchRelayOff As System.Windows.Forms.Button
+    Public WithEvents cLabel_04 As System.Windows.Forms.Label
+    Public WithEvents cLabel_05 As System.Windows.Forms.Label
+    Public WithEvents cFrame_02 As System.Windows.Forms.GroupBox
+    Public WithEvents cmdSwitchDigOutOff As System.Windows.Forms.Button
+    Public WithEvents cmdSwitchDigOutOn As System.Windows.Forms.Button
+    Public WithEvents txtOutTime As System.Windows.Forms.TextBox
+    Public WithEvents txtOutNum As System.Windows.Forms.TextBox
+    Public WithEvents cmdActivateDigOut As System.Windows.Forms.Button
+    Public WithEvents cLabel_03 As System.Windows.Forms.Label
+    Public WithEvents cLabel_02 As System.Windows.Forms.Label
+    Public WithEvents cFrame_04 As System.Windows.Forms.GroupBox
+    Public WithEvents txtRF_Gan As System.Windows.Forms.TextBox
+    Public WithEvents txtRF_TOut As System.Windows.Forms.TextBox
+    Public WithEvents cmdReadCfgRF As System.Windows.Forms.Button
+    Public WithEvents cmdWriteCfgRF As System.Windows.Forms.Button
+    Public WithEvents cLabel_09 As System.Windows.Forms.Label
+    Public WithEvents cLabel_10 As System.Windows.Forms.Label
+    Public WithEvents cLabel_08 As System.Windows.Forms.Label
+    Public WithEvents cmdSetCfg_26 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_25 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_25 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_24 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_24 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_23 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_23 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_22 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_22 As System.Windows.Forms.Button
+    Public WithEvents cLabel_07 As System.Windows.Forms.Label
+    Public WithEvents eParCfg_21 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_21 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_20 As System.Windows.Forms.TextBox
+    Public WithEvents cProgramar As System.Windows.Forms.Button
+    Public WithEvents cmdGetCfg As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_20 As System.Windows.Forms.Button
+    Public WithEvents txtStatus1 As System.Windows.Forms.TextBox
+    Public WithEvents eParCfg_19 As System.Windows.Forms.TextBox
+
+End Class
