@@ -8,6 +8,20 @@ Partial Friend Class form1
     Inherits System.Windows.Forms.Form
 
     Dim m_bAnsGetFWVer As Boolean
+    'Respuestas de configuración (frmCALRAZOCfg las lee a través de frmDemo).
+    Public m_iGetCfgPar As Byte
+    Public m_iSetCfgPar As Byte
+    Public m_iGetCfgVal As Byte
+    Dim m_iTipHard As Byte
+    Dim m_iSetConfig As Byte
+    Dim m_iSetConfigNet As Byte
+    Dim m_iGetConfigVal As Byte
+    Dim m_iGetConfigParam As Byte
+    Dim m_iGetConfigNetParam As Byte
+    Dim m_sGetConfigNetVal As String
+    Public m_iInitialDir As String
+    'Saldo leído de la tarjeta (ocho dígitos hex, byte bajo primero).
+    Dim saldo As String = ""
     Public con_Saldo As Boolean
     Dim m_bAnsActLed As Boolean
     Dim m_bFrameErr As Boolean
@@ -21,10 +35,6 @@ Partial Friend Class form1
     Public m_iPortType As Byte
     Public m_bSetUpRD As Boolean
     Public m_bSetUpBM As Boolean
-    ''' <summary>
-    ''' Highest COM number probed by the port scan.
-    ''' </summary>
-    Private Const PAS_LECTOR As Integer = 64
 
     Public m_bUseBioNet As Boolean
 

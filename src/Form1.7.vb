@@ -29,6 +29,37 @@ Partial Friend Class form1
     Dim m_bAnsRestore As Boolean
     'Almacena el argumento de la respuesta al comando Restore.
     Dim m_iAnsRestoreArg As Byte
+    'Respuestas y argumentos del resto de comandos del lector.
+    Dim m_bAnsTestLink As Boolean
+    Dim m_bAnsStartUp As Boolean
+    Dim m_bAnsSelect As Boolean
+    Dim m_iAnsSelectArg As Byte
+    Dim m_bAnsLogin As Boolean
+    Dim m_iAnsLoginArg As Byte
+    Dim m_bAnsRead As Boolean
+    Dim m_iAnsReadArg As Byte
+    Dim m_bAnsWrite As Boolean
+    Dim m_iAnsWriteArg As Byte
+    Dim m_bAnsWriteRead As Boolean
+    Dim m_iAnsWriteReadArg As Byte
+    Dim m_bAnsBackUp As Boolean
+    Dim m_iAnsBackUpArg As Byte
+    Dim m_bAnsBackUpRead As Boolean
+    Dim m_iAnsBackUpReadArg As Byte
+    Dim m_bAnsWriteKey As Boolean
+    Dim m_iAnsWriteKeyArg As Byte
+    Dim m_bAnsGetUID As Boolean
+    Dim m_bAnsGetATQA As Boolean
+    'Nivel de cascada del UID recibido.
+    Dim byCL As Byte
+    'Longitud esperada de la trama en recepción.
+    Dim m_iDataLen As Integer
+    'Captura de la siguiente trama válida para SendTrama_EspResp.
+    Dim m_bGetAnswer As Boolean
+    Dim m_sGetAnswer As String
+    'Delimitadores de trama.
+    Private Const STX As String = Chr(2)
+    Private Const ETX As String = Chr(3)
     'Time-Out de retado de respuesta.
 
 #End Region

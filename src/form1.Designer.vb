@@ -343,6 +343,7 @@ Partial Class form1
         Me.Picture4 = New System.Windows.Forms.PictureBox()
         Me.Picture3 = New System.Windows.Forms.Panel()
         Me.cKimaldi = New System.Windows.Forms.Label()
+        Me.cBravero = New System.Windows.Forms.Label()
         Me.listInfo = New System.Windows.Forms.ListBox()
         Me.cVersion = New System.Windows.Forms.Label()
         Me.cLabel_20 = New System.Windows.Forms.Label()

@@ -13,6 +13,30 @@ Partial Friend Class form1
     Private SREG As String = ""
     Private MREG As String = ""
 
+    'Estado de licencia y de I.A.D. compartido por Load y las rutinas I.A.D.
+    Private regi As String
+    Private regipru As String
+    Private regipru2 As Date
+    Private xqq As Integer
+    Private xx_sal As Integer
+    Private modelo_disco As String
+    Private comando_iad As String
+    Private mensaje_iad As String
+    Private id_usuario_licencia As String
+    ''' <summary>
+    ''' 01/01/2000 means no support end date was read from the server.
+    ''' </summary>
+    Private fecha_fin_asis As Date = #1/1/2000#
+
+    Private m_oToolTip As ToolTip
+
+    Private Delegate Sub AddInfoLine_CallBack(ByRef strLine As String)
+    Private Delegate Sub SetTextEvent_COMCallBack(ByVal sTextEvent As String)
+    Private Delegate Sub SetTextEvent_KSPCallBack(ByVal uiAppId As Byte, ByVal uiNodeId As Byte, ByVal sTextEvent As String)
+
+    Private Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hwnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
+    Private Const SW_SHOWNORMAL As Integer = 1
+
     ''' <summary>
     ''' VB bounds are upper indices: 3 bytes here, 12 in arrUID.
     ''' </summary>

@@ -19,6 +19,24 @@ Partial Friend Class frmCALRAZOCfg
     ''' Thirty parameter tooltips use messages 415 to 444.
     ''' </summary>
     Private Const INI_MIS_TIP_PAR As Integer = 415
+    ''' <summary>
+    ''' Message shown when reading the configuration fails.
+    ''' </summary>
+    Private Const INI_MIS_ERR As Integer = 335
+
+    ' Zona de flash que programan Grabar y Verificar; el registro de referencia está al inicio.
+    Private Const INI_FLASH2 As Integer = &HE000
+    Private Const FIN_FLASH2 As Integer = &HFFFF
+    Private Const INFO_PER1 As String = "E000"
+    Private Const INFO_PER2 As String = "E010"
+
+    ' Décimas de segundo que quedan de espera (m_oTimer las descuenta).
+    Private m_iTimeOut As Integer
+    ' Último valor leído o aceptado de cada parámetro, 1 a 30.
+    Private m_iValCfg(30) As Integer
+    ' Fichero .s19 a programar y registro de capacidad que contiene.
+    Private m_sPerFile As String = ""
+    Private m_sCapData As String = ""
 
     'variable para llamar la forma principal
     Private frmDemo As form1
