@@ -1,0 +1,62 @@
+Imports System.Reflection
+Imports DraviDor
+
+''' <summary>
+''' Arranca el programa una sola vez, detrás de una prueba de 30 días iniciada hoy como la inicia
+''' el botón 3 de registro, y contesta sus cuadros de mensaje: anota su texto y responde con la
+''' siguiente respuesta de la cola (Aceptar si no queda ninguna).
+''' </summary>
+Friend Module Programa
+    Public ReadOnly Mensajes As New List(Of String)
+    Public ReadOnly Respuestas As New Queue(Of DialogResult)
+    Private WithEvents Reloj As Timer
+    Private m_oPrincipal As form1
+
+    Public ReadOnly Property Principal As form1
+        Get
+            If m_oPrincipal Is Nothing Then
+                Pulsar(Global.DraviDor.My.MyProject.Forms.registro.Button3)
+                Reloj = New Timer With {.Interval = 50, .Enabled = True}
+                m_oPrincipal = Global.DraviDor.My.MyProject.Forms.form1
+                m_oPrincipal.Show()
+            End If
+            Return m_oPrincipal
+        End Get
+    End Property
+
+    ''' <summary>Hace clic en un control como lo haría el usuario, aunque esté oculto.</summary>
+    Public Sub Pulsar(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Atiende los eventos de la interfaz hasta que se cumple la condición o pasa el plazo.</summary>
+    Public Function Esperar(ByVal condicion As Func(Of Boolean), Optional ByVal segundos As Double = 5) As Boolean
+        Dim limite As Date = Now.AddSeconds(segundos)
+        Do Until condicion()
+            If Now > limite Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return True
+    End Function
+
+    Private Sub Reloj_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Reloj.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then
+                Dim campo As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Mensajes.Add(If(campo Is Nothing, f.Text, CStr(campo.GetValue(f))))
+                f.DialogResult = If(Respuestas.Count > 0, Respuestas.Dequeue(), DialogResult.OK)
+            End If
+        Next
+    End Sub
+End Module
+
+Public Module Comprobar
+    Public Sub Cierto(ByVal condicion As Boolean, ByVal que As String)
+        If Not condicion Then Throw New Exception("No se cumple: " & que)
+    End Sub
+
+    Public Sub Igual(ByVal esperado As Object, ByVal real As Object, ByVal que As String)
+        If Not Object.Equals(esperado, real) Then Throw New Exception(que & ": se esperaba <" & CStr(esperado) & "> y hay <" & CStr(real) & ">")
+    End Sub
+End Module
