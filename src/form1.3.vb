@@ -295,7 +295,7 @@ continuar:
 
         Call Me.SetEnableButtons(True)
 
-        Call Me.cmdScanCOM.PerformClick()
+        Call buscar_com()
         Call Me.clear.PerformClick()
         Call Me.ExeCheckedChanged()
 
