@@ -342,7 +342,7 @@ Partial Friend Class form1
                     iNumChar = iNumChar + 1
                 Loop
                 FileClose(vFile)
-                bm = New Bitmap(sSysName & sCad)
+                bm = New Bitmap(System.IO.Path.Combine(My.Application.Info.DirectoryPath, sCad))
                 SetFlag(iNumIdioma, bm)
                 iNumIdioma = iNumIdioma + 1
             End If
