@@ -35,7 +35,7 @@ Public Class Inicio
         If T = 5 Then
             form1.Show()
 
-            Hide()
+            Close()
             Timer1.Enabled = False
         Else
             With ProgressBar1

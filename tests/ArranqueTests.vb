@@ -7,7 +7,7 @@ Friend Class ArranqueTests
         Dim f As form1 = Programa.Principal
         Comprobar.Cierto(Programa.Mensajes.Any(Function(m) m.StartsWith("Lleva 0 de prueba")), "aviso de prueba en curso")
         Comprobar.Cierto(Not Global.DraviDor.My.MyProject.Forms.Inicio.Visible, "el splash se ha cerrado")
-        Comprobar.Cierto(f.Visible, "form1 visible")
+        Comprobar.Cierto(f.Visible And f.Enabled, "form1 visible y utilizable")
         Comprobar.Igual("1.02.04", f.versiondcpr.Text, "versión")
         Comprobar.Igual("UID", f.DataGridView1.Columns(0).HeaderText, "columna de UID memorizados")
     End Sub

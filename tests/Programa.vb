@@ -24,8 +24,9 @@ Friend Module Programa
         End Get
     End Property
 
-    ''' <summary>Hace clic en un control como lo haría el usuario, aunque esté oculto.</summary>
+    ''' <summary>Hace clic en un control habilitado como lo haría el usuario, aunque esté oculto.</summary>
     Public Sub Pulsar(ByVal c As Control)
+        If Not c.Enabled Then Throw New Exception(c.Name & " está deshabilitado")
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
     End Sub
 

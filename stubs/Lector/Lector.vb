@@ -26,6 +26,8 @@ Public Class Lector
     Private Shared iSector As Integer = -1
     Private Shared dAnuncio As Date = Date.MaxValue
     Private Shared oHost As NetworkStream
+    ' After ShutDown the reader answers nothing but WakeUp.
+    Private Shared bApagado As Boolean
 
     Public Shared Sub Main(ByVal args() As String)
         Dim iPuerto As Integer = If(args.Length > 0, CInt(args(0)), 1001)
@@ -188,6 +190,7 @@ Public Class Lector
         If t(na + 4) <> ETX Or t(na + 3) <> suma Mod 256 Then Return R(&HFE)
         Dim a(na - 1) As Byte
         Array.Copy(t, 3, a, 0, na)
+        If bApagado And t(1) <> &H13 Then Return Nothing
         Dim c As Byte()() = Tarjeta()
         Select Case t(1)
             Case &H0 : Return R(&H80)
@@ -197,8 +200,11 @@ Public Class Lector
             Case &H2 : Return R(&H82, 1, 2, 4)
             Case &H5
                 dAnuncio = Date.MaxValue
+                bApagado = True
                 Return R(&H85)
-            Case &H13 : Return R(&H93, 0)
+            Case &H13
+                bApagado = False
+                Return R(&H93, 0)
             Case &H3A
                 If na < 1 OrElse Not ExisteCfg(a(0)) Then Return R(&HBA, &HFE, 0)
                 Return R(&HBA, a(0), Cfg(a(0)))
