@@ -454,7 +454,7 @@ Partial Class form1
         End Try
 
         Dim sustituto As String
-        sustituto = Format(My.Settings.fecha_hasta_Asistencia, "yyyy/MM/dd")
+        sustituto = Format(CDate(My.Settings.fecha_hasta_Asistencia), "yyyy/MM/dd")
         ' Turns the formatted date into yyyy-MM-dd for the date column, for example 2009/01/01
         ' becomes 2009-01-01.
         sustituto = Replace(sustituto, "/", "-")

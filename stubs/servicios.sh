@@ -18,3 +18,9 @@ socat pty,link=COM1,raw,echo=0 tcp:127.0.0.1:1001 & PIDS+=($!)
 for _ in $(seq 50); do [ -e COM1 ] && break; sleep 0.1; done
 # Keeps the line open while the program opens and closes it (the port scan does).
 sleep infinity <>COM1 & PIDS+=($!)
+# The vendor's MySQL server: MariaDB with stubs/app_db.sql, its name db.example pointed here.
+# APP_DB_NUEVA=1 starts the database empty.
+grep -q ' db.example$' /etc/hosts || echo '127.0.0.1 db.example' >> /etc/hosts
+mysqladmin ping >/dev/null 2>&1 || service mariadb start >/dev/null
+[ "${APP_DB_NUEVA:-}" = 1 ] && mysql -e 'DROP DATABASE IF EXISTS app_db'
+mysql < "$STUBS/app_db.sql"

@@ -6,7 +6,7 @@ cd "$(dirname "$0")/.."
 dotnet build tests/DraviDor.Tests.vbproj -nologo -v q -clp:ErrorsOnly
 dotnet build stubs/Lector/Lector.vbproj -nologo -v q -clp:ErrorsOnly
 cd tests/bin/Debug
-# A clean home: the program's settings start empty each run.
-export HOME=$(mktemp -d)
+# A clean home and database: the program's settings and its server start empty each run.
+export HOME=$(mktemp -d) APP_DB_NUEVA=1
 . ../../../stubs/servicios.sh
 mono DraviDor.Tests.exe "$@"
