@@ -163,11 +163,7 @@ Friend Class LectorTests
         f.cSelCOM.SelectedIndex = 0
         Programa.Pulsar(f.Button12)
         Comprobar.Igual("0", Global.DraviDor.My.MySettings.Default.puerto_com, "puerto memorizado")
-        Dim g As New form1
-        g.Show()
-        Comprobar.Igual(CByte(1), g.m_iPortType, "el segundo arranque abre el COM memorizado")
-        Programa.Respuestas.Enqueue(DialogResult.Yes)
-        g.Close()
+        Programa.OtroArranque(Sub(g) Comprobar.Igual(CByte(1), g.m_iPortType, "el segundo arranque abre el COM memorizado"))
         Global.DraviDor.My.MySettings.Default.puerto_com = ""
     End Sub
 

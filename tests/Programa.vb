@@ -24,6 +24,25 @@ Friend Module Programa
         End Get
     End Property
 
+    ''' <summary>
+    ''' Arranca otra instancia de form1, como un nuevo arranque del programa, y la entrega a la
+    ''' prueba; al acabar confirma su salida y recoge lo que deja (Mono libera aún descriptores en sus
+    ''' finalizadores, que no deben cruzarse con los ficheros que se abran después).
+    ''' </summary>
+    Public Sub OtroArranque(ByVal prueba As Action(Of form1))
+        Dim g As New form1
+        g.Show()
+        Try
+            prueba(g)
+        Finally
+            Respuestas.Enqueue(DialogResult.Yes)
+            g.Close()
+            g = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+        End Try
+    End Sub
+
     ''' <summary>Hace clic en un control habilitado como lo haría el usuario, aunque esté oculto.</summary>
     Public Sub Pulsar(ByVal c As Control)
         If Not c.Enabled Then Throw New Exception(c.Name & " está deshabilitado")
