@@ -3,46 +3,7 @@ Imports DraviDor
 ''' <summary>Los trabajos del lector, por los manejadores de form1, contra el lector de stubs/.</summary>
 Friend Class LectorTests
     Private ReadOnly f As form1 = Programa.Principal
-
-    Private Function Registro() As String()
-        Return f.listInfo.Items.Cast(Of Object)().Select(Function(x) CStr(x)).ToArray()
-    End Function
-
-    Private Function Aparece(ByVal texto As String, Optional ByVal veces As Integer = 1, Optional ByVal segundos As Double = 5) As Boolean
-        Return Programa.Esperar(Function() Registro().Count(Function(l) l.Contains(texto)) >= veces, segundos)
-    End Function
-
-    Private Sub Responde(ByVal boton As Control, ByVal respuesta As String)
-        Programa.Pulsar(boton)
-        Comprobar.Cierto(Aparece(respuesta), respuesta & " en el registro tras " & boton.Name)
-    End Sub
-
-    ''' <summary>Ejecuta el bucle AutoRun de la pestaña dada hasta que el registro muestra n veces el texto.</summary>
-    Private Sub BucleHasta(ByVal pestana As Integer, ByVal texto As String, ByVal n As Integer)
-        f.tabAutoRun.SelectedIndex = pestana
-        Dim parar As New Timer With {.Interval = 100}
-        Dim limite As Date = Now.AddSeconds(30)
-        AddHandler parar.Tick, Sub()
-                                   If Registro().Count(Function(l) l.Contains(texto)) >= n Or Now > limite Then
-                                       parar.Stop()
-                                       Programa.Pulsar(f.cmdStop)
-                                   End If
-                               End Sub
-        parar.Start()
-        Programa.Pulsar(f.cmdStart)
-    End Sub
-
-    Private Sub Abrir()
-        Cerrar()
-        Programa.Pulsar(f.cmdOpenCOM)
-        Comprobar.Igual(CByte(1), f.m_iPortType, "línea serie abierta")
-    End Sub
-
-    Private Sub Cerrar()
-        If f.m_iPortType <> 0 Then Programa.Pulsar(f.cmdCloseCOM)
-        If f.chkBioMax2.Checked Then f.chkBioMax2.Checked = False
-        f.listInfo.Items.Clear()
-    End Sub
+    Private ReadOnly l As New Linea(f)
 
     <Prueba>
     Public Sub ElEscaneoListaYSeleccionaElCOMDelLector()
@@ -52,31 +13,31 @@ Friend Class LectorTests
 
     <Prueba>
     Public Sub PorElCOMResponden_TestLink_StartUp_FW_LEDs()
-        Abrir()
-        Comprobar.Cierto(Aparece("OpenPortCOM: OK"), "apertura")
-        Responde(f.cTestLink, ">>> AnsTestLink")
-        Responde(f.cStartUp, ">>> AnsStartUp")
-        Responde(f.cGetFWVersion, ">>> AnsGetFWVersion: 0x010204")
-        Responde(f.cLedGreen, "ActivateDigOut(&H00, &H64)")
-        Responde(f.cLedRed, "ActivateDigOut(&H01, &H64)")
-        Responde(f.cBeeper, "ActivateDigOut(&H03, &H64)")
-        Comprobar.Igual(3, Registro().Count(Function(l) l = ">>> AnsActivateDigOut"), "respuestas de LEDs y zumbador")
-        Responde(f.cmdCloseCOM, "ClosePort: OK")
+        l.Abrir()
+        Comprobar.Cierto(l.Aparece("OpenPortCOM: OK"), "apertura")
+        l.Responde(f.cTestLink, ">>> AnsTestLink")
+        l.Responde(f.cStartUp, ">>> AnsStartUp")
+        l.Responde(f.cGetFWVersion, ">>> AnsGetFWVersion: 0x010204")
+        l.Responde(f.cLedGreen, "ActivateDigOut(&H00, &H64)")
+        l.Responde(f.cLedRed, "ActivateDigOut(&H01, &H64)")
+        l.Responde(f.cBeeper, "ActivateDigOut(&H03, &H64)")
+        Comprobar.Igual(3, l.Registro().Count(Function(l) l = ">>> AnsActivateDigOut"), "respuestas de LEDs y zumbador")
+        l.Responde(f.cmdCloseCOM, "ClosePort: OK")
     End Sub
 
     <Prueba>
     Public Sub BucleDeBloqueLeeCadaTarjetaPresentada()
-        Abrir()
+        l.Abrir()
         f.chkLogin01.Checked = True
         f.chkReadBlock01.Checked = True
-        BucleHasta(0, ">>> AnsReadBlock: 0x", 3)
-        Comprobar.Cierto(Aparece("UID:  A1 B2 C3 D4") And Aparece("UID:  0B AD CA FE") And Aparece("UID:  12 34 56 78"), "las tres tarjetas")
-        Comprobar.Cierto(Aparece(">>> AnsLogin: 0x00", 3), "login con la clave de transporte")
+        l.BucleHasta(0, ">>> AnsReadBlock: 0x", 3)
+        Comprobar.Cierto(l.Aparece("UID:  A1 B2 C3 D4") And l.Aparece("UID:  0B AD CA FE") And l.Aparece("UID:  12 34 56 78"), "las tres tarjetas")
+        Comprobar.Cierto(l.Aparece(">>> AnsLogin: 0x00", 3), "login con la clave de transporte")
     End Sub
 
     <Prueba>
     Public Sub BucleDeSectorEscribeYLeeElSectorDeCadaTarjeta()
-        Abrir()
+        l.Abrir()
         f.chkLogin02.Checked = True
         f.chkWriteSector.Checked = True
         f.chkReadSector.Checked = True
@@ -84,36 +45,36 @@ Friend Class LectorTests
         f.txtWriteSector0.Text = StrDup(32, "1")
         f.txtWriteSector1.Text = StrDup(32, "2")
         f.txtWriteSector2.Text = StrDup(32, "3")
-        BucleHasta(1, ">>> AnsReadSector", 3)
+        l.BucleHasta(1, ">>> AnsReadSector", 3)
         f.chkWriteSector.Checked = False
         f.listInfo.Items.Clear()
-        BucleHasta(1, ">>> AnsReadSector", 3)
-        Comprobar.Cierto(Aparece("Block1 - 0x" & StrDup(32, "2"), 3), "lo escrito se lee en las tres tarjetas")
+        l.BucleHasta(1, ">>> AnsReadSector", 3)
+        Comprobar.Cierto(l.Aparece("Block1 - 0x" & StrDup(32, "2"), 3), "lo escrito se lee en las tres tarjetas")
         f.chkReadSector.Checked = False
         f.chkLogin02.Checked = False
     End Sub
 
     <Prueba>
     Public Sub PorTCPEnLaDireccionEscritaRespondeElLector()
-        Cerrar()
+        l.Cerrar()
         f.txtTCPAddr.Text = "127.0.0.1"
-        Responde(f.cmdOpenTCP, "OpenPortTCP: OK")
-        Responde(f.cTestLink, ">>> AnsTestLink")
-        Responde(f.cmdCloseTCP, "ClosePort: OK")
+        l.Responde(f.cmdOpenTCP, "OpenPortTCP: OK")
+        l.Responde(f.cTestLink, ">>> AnsTestLink")
+        l.Responde(f.cmdCloseTCP, "ClosePort: OK")
     End Sub
 
     <Prueba>
     Public Sub ConElLectorApagadoElBucleNoArrancaPorFaltaDeRespuesta()
-        Abrir()
-        Responde(f.cShutDown, ">>> AnsShutDown")
+        l.Abrir()
+        l.Responde(f.cShutDown, ">>> AnsShutDown")
         Programa.Mensajes.Clear()
         Programa.Pulsar(f.cmdStart)
-        Comprobar.Cierto(Aparece("TestNodeLink: Sin respuesta del lector"), "sin respuesta en el registro")
+        Comprobar.Cierto(l.Aparece("TestNodeLink: Sin respuesta del lector"), "sin respuesta en el registro")
         Comprobar.Cierto(Programa.Mensajes.Contains("No se puede iniciar: el lector no responde"), "aviso de que no arranca")
         Programa.Pulsar(f.cGetFWVersion)
-        Comprobar.Cierto(Aparece("AnsGetFWVer: Sin respuesta del lector"), "versión sin respuesta tras el reintento")
-        Responde(f.cWakeUp, ">>> AnsWakeUp")
-        Responde(f.cTestLink, ">>> AnsTestLink")
+        Comprobar.Cierto(l.Aparece("AnsGetFWVer: Sin respuesta del lector"), "versión sin respuesta tras el reintento")
+        l.Responde(f.cWakeUp, ">>> AnsWakeUp")
+        l.Responde(f.cTestLink, ">>> AnsTestLink")
     End Sub
 
     <Prueba>
@@ -129,37 +90,37 @@ Friend Class LectorTests
 
     <Prueba>
     Public Sub ConUnaKeyGrabadaDistintaElLoginSeRechaza()
-        Abrir()
+        l.Abrir()
         f.eValKey.Text = "A0A1A2A3A4A5"
         f.cSelPosKey.Text = "5"
-        Responde(f.cWriteKey, ">>> AnsWriteKeyE2P: 0x00")
+        l.Responde(f.cWriteKey, ">>> AnsWriteKeyE2P: 0x00")
         Comprobar.Igual("A0A1A2A3A4A5", f.a_6.Text, "key en la ficha de tarjeta maestra")
         f.chkLogin01.Checked = True
         f.chkReadBlock01.Checked = False
         f.cSelKeyNum01.Text = "5"
-        BucleHasta(0, "Operacion terminada con errores", 1)
-        Comprobar.Cierto(Aparece("Login: Error del lector - 1"), "login rechazado")
+        l.BucleHasta(0, "Operacion terminada con errores", 1)
+        Comprobar.Cierto(l.Aparece("Login: Error del lector - 1"), "login rechazado")
         f.eValKey.Text = "1"
         Programa.Pulsar(f.cWriteKey)
-        Comprobar.Cierto(Aparece("Key incorrecta"), "key que no es hexadecimal")
+        Comprobar.Cierto(l.Aparece("Key incorrecta"), "key que no es hexadecimal")
     End Sub
 
     <Prueba>
     Public Sub IncrementarUnBloqueQueNoEsDeValorDaError()
-        Abrir()
+        l.Abrir()
         f.chkLogin03.Checked = True
         f.chkIncDec.Checked = True
         f.cSelSector03.Text = "Sector 2"
         f.txtIncrValue.Text = "00000010"
-        BucleHasta(2, "Operacion terminada con errores", 1)
-        Comprobar.Cierto(Aparece("Increment: el bloque no es un bloque de valor"), "no es un bloque de valor")
+        l.BucleHasta(2, "Operacion terminada con errores", 1)
+        Comprobar.Cierto(l.Aparece("Increment: el bloque no es un bloque de valor"), "no es un bloque de valor")
         f.chkIncDec.Checked = False
         f.chkLogin03.Checked = False
     End Sub
 
     <Prueba>
     Public Sub ElPuertoMemorizadoSeReabreAlArrancar()
-        Cerrar()
+        l.Cerrar()
         f.cSelCOM.SelectedIndex = 0
         Programa.Pulsar(f.Button12)
         Comprobar.Igual("0", Global.DraviDor.My.MySettings.Default.puerto_com, "puerto memorizado")
@@ -169,31 +130,31 @@ Friend Class LectorTests
 
     <Prueba>
     Public Sub PasarelaBioMax2_UDP_KSP_Servidor()
-        Cerrar()
+        l.Cerrar()
         f.chkBioMax2.Checked = True
         f.txtUDPAddr.Text = "127.0.0.1"
-        Responde(f.cmdOpenUDP, "OpenPortUDP: OK")
-        Responde(f.cmdTestLink, "BM>>> AnsTestNodeLink")
-        Responde(f.cmdActivateRele, "BM>>> AnsActivateRelay")
-        Responde(f.cTestLink, ">>> AnsTestLink")
-        Responde(f.cmdCloseUDP, "ClosePort: OK")
+        l.Responde(f.cmdOpenUDP, "OpenPortUDP: OK")
+        l.Responde(f.cmdTestLink, "BM>>> AnsTestNodeLink")
+        l.Responde(f.cmdActivateRele, "BM>>> AnsActivateRelay")
+        l.Responde(f.cTestLink, ">>> AnsTestLink")
+        l.Responde(f.cmdCloseUDP, "ClosePort: OK")
 
         f.txtKSPAddr.Text = "127.0.0.1"
-        Responde(f.cmdOpenKSP, "OpenPortKSP: OK")
-        Comprobar.Cierto(Aparece(">>>NodeConnected"), "nodo conectado")
-        Responde(f.cmdGetFrwVersion, "AnsGetFirmwareVersion")
-        Responde(f.cTestLink, ">>> AnsTestLink")
-        Responde(f.cmdCloseKSP, "ClosePort: OK")
+        l.Responde(f.cmdOpenKSP, "OpenPortKSP: OK")
+        Comprobar.Cierto(l.Aparece(">>>NodeConnected"), "nodo conectado")
+        l.Responde(f.cmdGetFrwVersion, "AnsGetFirmwareVersion")
+        l.Responde(f.cTestLink, ">>> AnsTestLink")
+        l.Responde(f.cmdCloseKSP, "ClosePort: OK")
 
         f.cSelMode.Text = "0x2x > KPlus2 Mode"
         f.chkDirectMode.Checked = True
-        Responde(f.cmdOpenKSP, "OpenPortKSP: OK")
-        Responde(f.cStartUp, ">>> AnsStartUp")
-        Responde(f.cmdCloseKSP, "ClosePort: OK")
+        l.Responde(f.cmdOpenKSP, "OpenPortKSP: OK")
+        l.Responde(f.cStartUp, ">>> AnsStartUp")
+        l.Responde(f.cmdCloseKSP, "ClosePort: OK")
         f.cSelMode.Text = "0x4x > Reader Mode"
 
-        Responde(f.cmdOpenSVR, "OpenServerTCP: OK")
-        Responde(f.cmdCloseSVR, "ClosePort: OK")
+        l.Responde(f.cmdOpenSVR, "OpenServerTCP: OK")
+        l.Responde(f.cmdCloseSVR, "ClosePort: OK")
         f.chkBioMax2.Checked = False
     End Sub
 End Class
