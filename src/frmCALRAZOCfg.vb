@@ -40,7 +40,7 @@ Partial Friend Class frmCALRAZOCfg
     Public WithEvents lParCfg_01 As System.Windows.Forms.Label
 
 	Private WithEvents m_oTimer As Timers.Timer
-    Private Sub frmConfig_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmConfig_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         frmDemo = form1
 
         m_oTimer = New Timers.Timer
@@ -66,10 +66,10 @@ Partial Friend Class frmCALRAZOCfg
 
         SetEnableButtons(True)
     End Sub
-    Private Sub frmConfig_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmConfig_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         m_oToolTip = Nothing
     End Sub
-	Private Sub frmCALRAZOCfg_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+	Private Sub frmCALRAZOCfg_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Stops further ticks before the timer is released.
         If m_oTimer.Enabled = True Then m_oTimer.Enabled = False
         m_oTimer = Nothing

@@ -60,12 +60,49 @@ Friend Module Programa
         Return True
     End Function
 
+    ''' <summary>
+    ''' Abre un diálogo modal y, cuando está listo, hace la prueba dentro de él; después lo cierra.
+    ''' </summary>
+    Public Sub EnDialogo(Of T As Form)(ByVal abrir As Action, ByVal listo As Func(Of T, Boolean), ByVal prueba As Action(Of T))
+        Dim fallo As Exception = Nothing
+        Dim espera As New Timer With {.Interval = 100}
+        AddHandler espera.Tick, Sub()
+                                    Dim d As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso listo(x))
+                                    If d Is Nothing Then Exit Sub
+                                    espera.Stop()
+                                    Try
+                                        prueba(d)
+                                    Catch ex As Exception
+                                        fallo = ex
+                                    End Try
+                                    d.Close()
+                                End Sub
+        espera.Start()
+        abrir()
+        espera.Stop()
+        If fallo IsNot Nothing Then Throw New Exception("En el diálogo: " & fallo.Message, fallo)
+    End Sub
+
+    ''' <summary>El fichero que se elige en el siguiente diálogo de abrir fichero.</summary>
+    Public Fichero As String
+
+    ''' <summary>En el diálogo de fichero de Mono escribe la ruta y pulsa Abrir.</summary>
+    Private Sub Elegir(ByVal dialogo As Form, ByVal ruta As String)
+        Const Privado As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim fd As Object = dialogo.GetType().GetField("owner", Privado).GetValue(dialogo)
+        CType(GetType(FileDialog).GetField("fileNameComboBox", Privado).GetValue(fd), ComboBox).Text = ruta
+        CType(GetType(FileDialog).GetField("openSaveButton", Privado).GetValue(fd), Button).PerformClick()
+    End Sub
+
     Private Sub Reloj_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Reloj.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then
                 Dim campo As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Mensajes.Add(If(campo Is Nothing, f.Text, CStr(campo.GetValue(f))))
                 f.DialogResult = If(Respuestas.Count > 0, Respuestas.Dequeue(), DialogResult.OK)
+            ElseIf f.GetType().Name = "DialogForm" AndAlso f.Visible AndAlso Fichero IsNot Nothing Then
+                Elegir(f, Fichero)
+                Fichero = Nothing
             End If
         Next
     End Sub

@@ -195,7 +195,8 @@ Public Class Lector
         Select Case t(1)
             Case &H0 : Return R(&H80)
             Case &H1
-                Presentar(0)
+                ' With an argument it only sets the watchdog (B1 off, B0 on).
+                If na = 0 Then Presentar(0)
                 Return R(&H81)
             Case &H2 : Return R(&H82, 1, 2, 4)
             Case &H5
