@@ -115,7 +115,6 @@ Friend Class LectorTests
         l.BucleHasta(2, "Operacion terminada con errores", 1)
         Comprobar.Cierto(l.Aparece("Increment: el bloque no es un bloque de valor"), "no es un bloque de valor")
         f.chkIncDec.Checked = False
-        f.chkLogin03.Checked = False
     End Sub
 
     <Prueba>

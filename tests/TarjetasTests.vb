@@ -55,6 +55,7 @@ Friend Class TarjetasTests
     <Prueba>
     Public Sub TarjetasVirgenesConLaKeyEnElLector()
         l.Abrir()
+        f.cSelSector01.Text = "Sector 5"
         f.a_6.Text = "B0B1B2B3B4B5"
         Programa.Pulsar(f.Button8)
         Comprobar.Igual("B0B1B2B3B4B5FF0780FFFFFFFFFFFFFF", f.txtWriteBlock.Text, "bloque de keys")
@@ -69,6 +70,7 @@ Friend Class TarjetasTests
         l.BucleHasta(0, ">>> AnsReadBlock", 1)
         Comprobar.Cierto(l.Aparece(">>> AnsLogin: 0x00"), "login con la nueva key")
         f.chkReadBlock01.Checked = False
+        f.cSelSector01.Text = "Sector 1"
     End Sub
 
     <Prueba>
@@ -116,6 +118,16 @@ Friend Class TarjetasTests
         Comprobar.Igual("150", f.n_s.Text, "nuevo saldo")
         Codificar()
         Comprobar.Igual("150", Saldo(), "saldo tras la recarga")
+        f.cSelSector03.Text = "Sector 1"
+        f.cSelIOBlock.Text = "Block 1"
+        f.cSelIDBlock.Text = "Block 1"
+        f.txtIncrValue.Text = "0000000A"
+        f.chkLogin03.Checked = True
+        f.chkIncDec.Checked = True
+        f.listInfo.Items.Clear()
+        l.BucleHasta(2, ">>> AnsIncrement: 0x00", 1)
+        f.chkIncDec.Checked = False
+        Comprobar.Igual("160", Saldo(), "saldo tras el bucle de valor")
     End Sub
 
     <Prueba>
