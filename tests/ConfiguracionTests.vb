@@ -44,13 +44,8 @@ Friend Class ConfiguracionTests
                        Programa.Pulsar(d.cmdGetCfg)
                        Comprobar.Igual("&H00", d.eParCfg_05.Text, "configuración de fábrica")
                        d.eParCfg_05.Text = "300"
-                       Dim fallo As Exception = Nothing
-                       Try
-                           Programa.Pulsar(d.cmdSetCfg_05)
-                       Catch ex As Exception
-                           fallo = ex
-                       End Try
-                       Comprobar.Cierto(fallo IsNot Nothing And d.eParCfg_05.ForeColor = Color.Red, "un valor fuera de rango no se envía")
+                       Comprobar.Falla(Sub() Programa.Pulsar(d.cmdSetCfg_05), "un valor fuera de rango no se envía")
+                       Comprobar.Igual(Color.Red, d.eParCfg_05.ForeColor, "queda en rojo")
                    End Sub)
     End Sub
 

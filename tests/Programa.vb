@@ -113,6 +113,16 @@ Public Module Comprobar
         If Not condicion Then Throw New Exception("No se cumple: " & que)
     End Sub
 
+    ''' <summary>Comprueba que la acción termina en una excepción, como termina el programa en ese caso.</summary>
+    Public Sub Falla(ByVal accion As Action, ByVal que As String)
+        Try
+            accion()
+        Catch ex As Exception
+            Exit Sub
+        End Try
+        Throw New Exception("No falla: " & que)
+    End Sub
+
     Public Sub Igual(ByVal esperado As Object, ByVal real As Object, ByVal que As String)
         If Not Object.Equals(esperado, real) Then Throw New Exception(que & ": se esperaba <" & CStr(esperado) & "> y hay <" & CStr(real) & ">")
     End Sub

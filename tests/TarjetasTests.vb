@@ -43,13 +43,7 @@ Friend Class TarjetasTests
         Codificar()
         Comprobar.Cierto(l.Aparece("WriteBlock(&H04, &H" & f.txtWriteBlock.Text & ")"), "escrita en la tarjeta")
         f.a_6.Text = "A0A1A2A3A4"
-        Dim fallo As Exception = Nothing
-        Try
-            Programa.Pulsar(f.Button3)
-        Catch ex As Exception
-            fallo = ex
-        End Try
-        Comprobar.Cierto(fallo IsNot Nothing, "una key corta no se acepta")
+        Comprobar.Falla(Sub() Programa.Pulsar(f.Button3), "una key corta no se acepta")
     End Sub
 
     <Prueba>

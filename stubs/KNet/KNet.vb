@@ -10,11 +10,10 @@ Imports System.Threading
 Namespace KNet
 
     ''' <summary>
-    ''' A byte stream read on its own thread; what arrives is raised on the creator's thread.
+    ''' What every object of the library has: its version, and its events raised on the thread that
+    ''' created it (the form's), as a line's answers come in on other threads.
     ''' </summary>
-    Public MustInherit Class StreamLine
-        Public Event DataReceived(ByVal sData As String)
-        Protected m_oStream As Stream
+    Public MustInherit Class KNetObject
         Protected ReadOnly m_oCtx As SynchronizationContext = SynchronizationContext.Current
 
         Public ReadOnly Property GetVersion As String
@@ -26,6 +25,13 @@ Namespace KNet
         Protected Sub Post(ByVal oAct As Action)
             If m_oCtx Is Nothing Then oAct() Else m_oCtx.Post(Sub(o) oAct(), Nothing)
         End Sub
+    End Class
+
+    ''' <summary>A byte stream read on its own thread.</summary>
+    Public MustInherit Class StreamLine
+        Inherits KNetObject
+        Public Event DataReceived(ByVal sData As String)
+        Protected m_oStream As Stream
 
         Protected Sub StartReading(ByVal oStream As Stream)
             m_oStream = oStream
@@ -138,20 +144,10 @@ Namespace KNet
     ''' checksum, ETX) and hands each on.
     ''' </summary>
     Public MustInherit Class BioMax2Unit
-        Protected ReadOnly m_oCtx As SynchronizationContext = SynchronizationContext.Current
+        Inherits KNetObject
         Private WithEvents m_oSerial As SerialCom
         Private WithEvents m_oTCP As TCPClient
         Private m_sRx As String = ""
-
-        Public ReadOnly Property GetVersion As String
-            Get
-                Return "VER1.0.0"
-            End Get
-        End Property
-
-        Protected Sub Post(ByVal oAct As Action)
-            If m_oCtx Is Nothing Then oAct() Else m_oCtx.Post(Sub(o) oAct(), Nothing)
-        End Sub
 
         Protected Function OpenSerial(ByVal sSettings As String) As Integer
             m_oSerial = New SerialCom
