@@ -3,6 +3,7 @@
 # and the serial line to it, a socat pseudo-terminal linked as COM1 in this folder.
 # Sourced by start.sh and tests/run.sh; what it starts ends with the shell that sourced it.
 # LECTOR_UIDS: the cards presented in turn (default A1B2C3D4,0BADCAFE,12345678).
+export PATH="$PATH:/usr/sbin:/sbin"
 STUBS=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)
 PIDS=()
 trap 'kill "${PIDS[@]}" 2>/dev/null' EXIT
