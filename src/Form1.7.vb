@@ -166,6 +166,12 @@ Partial Friend Class form1
         Dim VetLong(17) As Byte         'Vector de número de argumentos
         Dim iInd As Short               'Indice
 
+        ' The value is checked as in Increment, so no wrong amount is debited.
+        If Not ChkValHex(txtIncrValue.Text, 8) Then
+            AddInfoLine(GetMis(255))
+            Return 2
+        End If
+
         m_iTimeOut = 20
         ' Cleared before sending so that a previous Decrement answer is not taken as this one's.
         m_bAnsDecrement = False
@@ -289,6 +295,8 @@ Partial Friend Class form1
     ''' <remarks></remarks>
     Public Function EnviaTrama(ByRef OpC As Byte, ByRef NA As Byte, ByRef Arg() As Byte) As Byte
         On Error Resume Next
+        ' If sending throws (port closed, connection dropped), the frame counts as unsent: 1.
+        EnviaTrama = 1
 
         Dim sTramaHex As String
         Dim iInd As Short

@@ -10,13 +10,15 @@ Public Class Actualizacion
         Label7.Visible = True
         Application.DoEvents()
         Me.Refresh()
-        Descargar_Archivo("http://www.vendor-updates.example/files/actualizaciones/krdges/setup.msi", "c:\infokrdges\actualizaciones\setup.msi")
+        Descargar_Archivo("https://www.vendor-updates.example/files/actualizaciones/krdges/setup.msi", "c:\infokrdges\actualizaciones\setup.msi")
 
     End Sub
     Public Function Descargar_Archivo(ByVal Url As String, ByVal Path_Destino As String) As Boolean
         If Url = Nothing Or Path_Destino = Nothing Then Exit Function
         If Len(Dir(Path_Destino)) Then Kill(Path_Destino) Else
         On Error Resume Next : My.Computer.Network.DownloadFile(Url, Path_Destino, "", "", True, 500, True)
+        ' A failed download is reported here; the program stays open and runs no installer.
+        If Err.Number <> 0 Then PictureBox1.Visible = False : MsgBox(Err.Description) : Err.Clear() : Exit Function
         PictureBox1.Visible = False
         form1.Hide()
         Me.Hide()

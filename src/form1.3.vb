@@ -208,6 +208,8 @@ continuar:
         ' The timer fires every 100 ms and is created only after the licence checks have passed or
         ' been skipped.
         m_oTimer = New System.Timers.Timer()
+        ' The ticks run on this form's thread, so a tick cannot undo a new command's m_iTimeOut.
+        m_oTimer.SynchronizingObject = Me
         m_oTimer.Interval = 100
         m_oTimer.Enabled = True
 
@@ -232,9 +234,8 @@ continuar:
         Me.cInfoUDP.Text = "BioNet - ver." & Replace(Me.BioNET.GetVersion.ToString, "VER", "")
         Me.cInfoKSP.Text = "BioKSP - ver." & Replace(Me.BioKSP.GetVersion.ToString, "VER", "")
         Me.cInfoSVR.Text = "BioKSP - ver." & Replace(Me.BioKSP.GetVersion.ToString, "VER", "")
-        ' A relative file name is resolved against the current directory, and this call throws if
-        ' KNet.dll is not found there.
-        Me.cInfoDLL.Text = "KNet.dll - ver. " & System.Reflection.AssemblyName.GetAssemblyName("KNet.dll").Version.ToString
+        ' KNet.dll is read from the program's folder, whatever the current directory is.
+        Me.cInfoDLL.Text = "KNet.dll - ver. " & System.Reflection.AssemblyName.GetAssemblyName(Path.Combine(Me.m_iInitialDir, "KNet.dll")).Version.ToString
 
         Me.m_iExeBucle = 0
         Me.m_iPortType = 0
@@ -322,9 +323,9 @@ continuar:
 revisar:
         revisar_Actualizacion()
 
-        If My.Settings.puerto_com <> "" Then
-            ' The saved port is used as a list index, so it must be numeric and within cSelCOM's
-            ' item count.
+        ' The saved port is used as a list index, so it must be numeric; one beyond the ports
+        ' found now (a device unplugged) is not reopened.
+        If My.Settings.puerto_com <> "" AndAlso Int(My.Settings.puerto_com) < Me.cSelCOM.Items.Count Then
             Me.cSelCOM.SelectedIndex = Int(My.Settings.puerto_com)
             conectar_com()
         End If

@@ -66,8 +66,8 @@ ERR_Borrar:
         m_sCapData = ""
         Do Until EOF(iFile)
             sIn = LineInput(iFile)
-            ' Any record whose first 16 data bytes are all FF is skipped, whatever its length.
-            If Mid(sIn, 1, 2) = "S1" And Mid(sIn, 9, 32) <> "FFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFF" Then
+            ' A record whose whole data field is 16 FF bytes is skipped, as Verificar skips it.
+            If Mid(sIn, 1, 2) = "S1" And Mid(sIn, 9, (Val("&H" & Mid(sIn, 3, 2)) - 3) * 2) <> "FFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFF" Then
                 ' The S1 count byte covers the 2 address bytes and the 1 checksum byte as well as
                 ' the data, hence the -3. For example, a count of 13 hex (19) gives 16 data bytes,
                 ' read as 32 hex characters from column 9. The checksum is not read.
@@ -137,8 +137,8 @@ ERR_GrabaCap:
                 sDir = Mid(sIn, 5, 4)
                 sDat = Mid(sIn, 9, iLon * 2)
                 iDir = Val("&H" & Mid(sDir, 1, 2)) * 256 + Val("&H" & Mid(sDir, 3, 2))
-                ' This compares the whole data field, so only a 16-byte all-FF record is skipped
-                ' here. Grabar skips on the first 16 bytes alone.
+                ' This compares the whole data field, so only a 16-byte all-FF record is skipped,
+                ' here as in Grabar.
                 If sDat <> "FFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFF" Then
                     ' Verificar fills m_sCapData itself, so VerificarCap also works when Grabar
                     ' has not run in this session.
@@ -254,10 +254,15 @@ ERR_VerificaCap:
 
         Dim bDat(2) As Byte
 
-        ' Val returns a Double and it is converted to Byte here. Values outside 0-255 raise an
-        ' overflow, and fractions are rounded. Element 0 is not sent.
-        bDat(1) = Val(txtOutNum.Text)
-        bDat(2) = Val(txtOutTime.Text)
+        ' Val returns a Double and it is converted to Byte here. Values outside 0-255 are not
+        ' sent and the message says so, and fractions are rounded. Element 0 is not sent.
+        Try
+            bDat(1) = Val(txtOutNum.Text)
+            bDat(2) = Val(txtOutTime.Text)
+        Catch ex As OverflowException
+            MsgBox(frmDemo.GetMis(336), MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
         EnviaTrama(60, 2, bDat)
 
     End Sub
@@ -266,7 +271,12 @@ ERR_VerificaCap:
 
         Dim bDat(2) As Byte
 
-        bDat(1) = Val(txtOutNum.Text)
+        Try
+            bDat(1) = Val(txtOutNum.Text)
+        Catch ex As OverflowException
+            MsgBox(frmDemo.GetMis(336), MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
         bDat(2) = 1
         EnviaTrama(61, 2, bDat)
 
@@ -276,7 +286,12 @@ ERR_VerificaCap:
 
         Dim bDat(2) As Byte
 
-        bDat(1) = Val(txtOutNum.Text)
+        Try
+            bDat(1) = Val(txtOutNum.Text)
+        Catch ex As OverflowException
+            MsgBox(frmDemo.GetMis(336), MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
         bDat(2) = 0
         EnviaTrama(61, 2, bDat)
 
@@ -286,8 +301,13 @@ ERR_VerificaCap:
 
         Dim bDat(2) As Byte
 
-        bDat(1) = Val(txtRelNum.Text)
-        bDat(2) = Val(txtRelTime.Text)
+        Try
+            bDat(1) = Val(txtRelNum.Text)
+            bDat(2) = Val(txtRelTime.Text)
+        Catch ex As OverflowException
+            MsgBox(frmDemo.GetMis(336), MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
         EnviaTrama(62, 2, bDat)
 
     End Sub
@@ -296,7 +316,12 @@ ERR_VerificaCap:
 
         Dim bDat(2) As Byte
 
-        bDat(1) = Val(txtRelNum.Text)
+        Try
+            bDat(1) = Val(txtRelNum.Text)
+        Catch ex As OverflowException
+            MsgBox(frmDemo.GetMis(336), MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
         bDat(2) = 1
         EnviaTrama(63, 2, bDat)
 
@@ -306,7 +331,12 @@ ERR_VerificaCap:
 
         Dim bDat(2) As Byte
 
-        bDat(1) = Val(txtRelNum.Text)
+        Try
+            bDat(1) = Val(txtRelNum.Text)
+        Catch ex As OverflowException
+            MsgBox(frmDemo.GetMis(336), MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
         bDat(2) = 0
         EnviaTrama(63, 2, bDat)
 
@@ -368,8 +398,13 @@ ERR_RF:
         Dim bDat(2) As Byte
 
         ' Gain and timeout are sent as two separate bytes, not packed back into one.
-        bDat(1) = Val(txtRF_Gan.Text)
-        bDat(2) = Val(txtRF_TOut.Text)
+        Try
+            bDat(1) = Val(txtRF_Gan.Text)
+            bDat(2) = Val(txtRF_TOut.Text)
+        Catch ex As OverflowException
+            MsgBox(frmDemo.GetMis(336), MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
         EnviaTrama(54, 2, bDat)
 
     End Sub
@@ -395,13 +430,14 @@ ERR_RF:
         Dim sAux, sAux2 As String
 
         ' The input is hex text, two characters per byte. Bytes 9 to 29 are taken as ASCII up to
-        ' the first FF, and bytes 1-3 become the "vA.B.C" suffix. Byte 0 is not used.
+        ' the first FF or the end of the text, and bytes 1-3 become the "vA.B.C" suffix. Byte 0 is
+        ' not used.
         If Len(sInfo) > 16 Then
             sAux = ""
             iPos = 9
             Do While iPos < 30
                 sAux2 = Mid(sInfo, iPos * 2 + 1, 2)
-                If sAux2 <> "FF" Then
+                If sAux2 <> "FF" And sAux2 <> "" Then
                     sAux = sAux & Chr(Val("&H" & sAux2))
                     iPos = iPos + 1
                 Else

@@ -44,6 +44,8 @@ Partial Friend Class frmCALRAZOCfg
         frmDemo = form1
 
         m_oTimer = New Timers.Timer
+        ' The ticks run on this form's thread, so a tick cannot undo a new command's m_iTimeOut.
+        m_oTimer.SynchronizingObject = Me
         ' The command waits in this form depend on this timer to end, so it must be running before
         ' the first ExeGetCfg call.
         m_oTimer.Interval = 100
@@ -266,9 +268,16 @@ Partial Friend Class frmCALRAZOCfg
         SetEnableButtons(False)
         m_iTimeOut = 10 '1 Seg
         AcArg(1) = iNumBox
-        ' The text must evaluate to 0..255 to fit the byte argument. Hex text shown by ExeGetCfg
-        ' is accepted, because Val reads the "&H" prefix, e.g. Val("&H1F") = 31.
-        AcArg(2) = Val(GetEditBoxCfg(iNumBox).Text)
+        ' The text must evaluate to 0..255 to fit the byte argument; any other value is not sent,
+        ' the message says so and the buttons come back. Hex text shown by ExeGetCfg is accepted,
+        ' because Val reads the "&H" prefix, e.g. Val("&H1F") = 31.
+        Try
+            AcArg(2) = Val(GetEditBoxCfg(iNumBox).Text)
+        Catch ex As OverflowException
+            MsgBox(frmDemo.GetMis(336), MsgBoxStyle.Critical)
+            SetEnableButtons(True)
+            Exit Sub
+        End Try
         frmDemo.m_iSetCfgPar = 0
         EnviaTrama(&H3B, 2, AcArg)
         ' Waits until the reply handler sets m_iSetCfgPar to a nonzero value or the timer has
@@ -308,10 +317,16 @@ Partial Friend Class frmCALRAZOCfg
     Private Sub cSetSecurityLevel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cSetSecurityLevel.Click
         Dim AcArg(0 To 2) As Byte
 
-        ' Level and password are each sent as a single byte, so each must evaluate to 0..255.
-        ' Index 0 of the argument array is never filled, here or in the other commands.
-        AcArg(1) = Val(eSecLevel.Text)
-        AcArg(2) = Val(eSecPass.Text)
+        ' Level and password are each sent as a single byte, so each must evaluate to 0..255;
+        ' otherwise nothing is sent and the message says so. Index 0 of the argument array is
+        ' never filled, here or in the other commands.
+        Try
+            AcArg(1) = Val(eSecLevel.Text)
+            AcArg(2) = Val(eSecPass.Text)
+        Catch ex As OverflowException
+            MsgBox(frmDemo.GetMis(336), MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
         EnviaTrama(&HF, 2, AcArg)
         ' No reply is checked here. This is a fixed wait of about two ticks before the
         ' configuration is read again.
@@ -418,13 +433,14 @@ L_SENSOR_CFG_EXIT:
     End Sub
     Private Sub ExeLeer()
 
-        ' Any error jumps to FIN so the buttons are always enabled again.
+        ' Any error jumps to FIN, where it is shown, so the buttons are always enabled again.
         On Error GoTo FIN
 
         SetEnableButtons(False)
         SetInfoPer("")
         LeerRef()
 FIN:
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical)
         SetEnableButtons(True)
 
     End Sub
@@ -468,8 +484,9 @@ FIN:
         If j = 0 Then j = VerificarCap()
 
 FIN:
-        ' FIN is reached on success, on cancel and on any error, so the watchdog command from the
-        ' start is always followed by this one.
+        ' FIN is reached on success, on cancel and on any error, which is shown, so the watchdog
+        ' command from the start is always followed by this one.
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical)
         AcArg(1) = &HB0
         i = frmDemo.EnviaTrama(&H1, 1, AcArg)
         SetEnableButtons(True)

@@ -44,7 +44,10 @@ Friend Class ConfiguracionTests
                        Programa.Pulsar(d.cmdGetCfg)
                        Comprobar.Igual("&H00", d.eParCfg_05.Text, "configuración de fábrica")
                        d.eParCfg_05.Text = "300"
-                       Comprobar.Falla(Sub() Programa.Pulsar(d.cmdSetCfg_05), "un valor fuera de rango no se envía")
+                       Programa.Mensajes.Clear()
+                       Programa.Pulsar(d.cmdSetCfg_05)
+                       Comprobar.Cierto(Programa.Mensajes.Contains("El lector no ha aceptado el parametro."), "un valor fuera de rango no se envía")
+                       Comprobar.Cierto(d.cmdSetCfg_05.Enabled, "los botones vuelven")
                        Comprobar.Igual(Color.Red, d.eParCfg_05.ForeColor, "queda en rojo")
                    End Sub)
     End Sub
@@ -55,6 +58,12 @@ Friend Class ConfiguracionTests
                        d.eSecLevel.Text = "1"
                        d.eSecPass.Text = "2"
                        l.Responde(d.cSetSecurityLevel, "Secure AutomaticCFG(&H01, &H02)")
+                       d.eSecPass.Text = "256"
+                       d.txtOutTime.Text = "300"
+                       Programa.Mensajes.Clear()
+                       Programa.Pulsar(d.cSetSecurityLevel)
+                       Programa.Pulsar(d.cmdActivateDigOut)
+                       Comprobar.Igual(2, Programa.Mensajes.Where(Function(m) m = "El lector no ha aceptado el parametro.").Count(), "valores fuera de rango no se envían")
                        d.txtOutNum.Text = "1"
                        d.txtOutTime.Text = "5"
                        l.Responde(d.cmdActivateDigOut, "ActivateDigOut(&H01, &H05)")
@@ -89,6 +98,7 @@ Friend Class ConfiguracionTests
             "S113E0000031303200000000004C4543544F5220B5",
             "S113E01043414C52415A4FFFFFFFFFFFFFFFFFFF00",
             "S113E100000102030405060708090A0B0C0D0E0F00",
+            "S123E200FFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFF000102030405060708090A0B0C0D0E0F00",
             "S9030000FC"})
         Configurar(Sub(d)
                        Programa.Fichero = s19

@@ -72,6 +72,9 @@ Friend Class IadTests
             Comprobar.Cierto(a.Visible, "ventana de actualización")
             Comprobar.Igual("CALRAZO-Ges|1.02.05|Nuevas tarjetas", a.soft.Text & "|" & a.ver.Text & "|" & a.mej.Text, "datos de la versión")
             Comprobar.Igual(#12/1/2026#, CDate(a.fech.Text), "fecha de la versión")
+            Programa.Mensajes.Clear()
+            Comprobar.Cierto(Not a.Descargar_Archivo("http://127.0.0.1:9/setup.msi", IO.Path.GetFullPath("setup.msi")), "descarga fallida")
+            Comprobar.Cierto(Programa.Mensajes.Count = 1 And f.Visible And a.Visible, "el error se muestra y el programa sigue abierto")
             a.Hide()
         Finally
             Servidor("update versiones_Software set version = '1.02.04' where ID = 10")

@@ -124,6 +124,8 @@ Friend Class LectorTests
         Programa.Pulsar(f.Button12)
         Comprobar.Igual("0", Global.DraviDor.My.MySettings.Default.puerto_com, "puerto memorizado")
         Programa.OtroArranque(Sub(g) Comprobar.Igual(CByte(1), g.m_iPortType, "el segundo arranque abre el COM memorizado"))
+        Global.DraviDor.My.MySettings.Default.puerto_com = "1"
+        Programa.OtroArranque(Sub(g) Comprobar.Cierto(g.m_iPortType = 0 And g.DataGridView1.ColumnCount = 1, "un COM que ya no está no se abre y el arranque sigue"))
         Global.DraviDor.My.MySettings.Default.puerto_com = ""
     End Sub
 

@@ -42,6 +42,9 @@ Friend Class TarjetasTests
         Comprobar.Igual("A0A1A2A3A4A5", Global.DraviDor.My.MySettings.Default.key_mifarekrd, "key guardada")
         Codificar()
         Comprobar.Cierto(l.Aparece("WriteBlock(&H04, &H" & f.txtWriteBlock.Text & ")"), "escrita en la tarjeta")
+        f.a_5.Text = "FFFF"
+        Programa.Pulsar(f.Button3)
+        Comprobar.Igual("CE", f.a_9.Text, "checksum de una suma mayor que 255")
         f.a_6.Text = "A0A1A2A3A4"
         Comprobar.Falla(Sub() Programa.Pulsar(f.Button3), "una key corta no se acepta")
     End Sub
@@ -78,6 +81,10 @@ Friend Class TarjetasTests
         Comprobar.Igual(32, Len(f.txtWriteBlock.Text), "bloque completo")
         Comprobar.Igual("0A4", Global.DraviDor.My.MySettings.Default.calrazo_temp_Rele, "tiempo de relé guardado")
         Codificar()
+        f.c_5.Text = "F"
+        f.c_6.Text = "FFF"
+        Programa.Pulsar(f.Button4)
+        Comprobar.Igual("10", f.c_14.Text, "checksum de una suma mayor que 255")
     End Sub
 
     <Prueba>
@@ -120,6 +127,11 @@ Friend Class TarjetasTests
         f.chkIncDec.Checked = True
         f.listInfo.Items.Clear()
         l.BucleHasta(2, ">>> AnsIncrement: 0x00", 1)
+        f.cSelIncDec.Text = "Decrement"
+        f.txtIncrValue.Text = "ZZ"
+        l.BucleHasta(2, "Operacion terminada con errores", 1)
+        Comprobar.Cierto(l.Aparece("Valor incorrecto") And Not l.Aparece("AnsDecrement", 1, 0), "un valor que no es hexadecimal no se descuenta")
+        f.cSelIncDec.Text = "Increment"
         f.chkIncDec.Checked = False
         Comprobar.Igual("160", Saldo(), "saldo tras el bucle de valor")
     End Sub
