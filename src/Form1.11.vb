@@ -54,9 +54,7 @@ Partial Friend Class form1
         clabel_24.Text = GetMis(29)
         clabel_25.Text = GetMis(30)
         clabel_26.Text = GetMis(31)
-        ' This label is the only caption looked up through the constant PAS_KPLUS2, so changing
-        ' that constant changes this label's text.
-        cLabel_27.Text = GetMis(PAS_KPLUS2)
+        cLabel_27.Text = GetMis(32)
         clabel_28.Text = GetMis(33)
         clabel_29.Text = GetMis(34)
         clabel_30.Text = GetMis(35)

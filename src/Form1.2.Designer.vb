@@ -208,10 +208,10 @@ Partial Class form1
         Me.s_r.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.s_r.ForeColor = System.Drawing.SystemColors.WindowText
         Me.s_r.Location = New System.Drawing.Point(78, 34)
-        Me.s_r.MaxLength = PAS_KPLUS2
+        Me.s_r.MaxLength = 32
         Me.s_r.Name = "s_r"
         Me.s_r.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.s_r.Size = New System.Drawing.Size(PAS_LECTOR, 20)
+        Me.s_r.Size = New System.Drawing.Size(64, 20)
         Me.s_r.TabIndex = 300
         Me.s_r.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
@@ -242,7 +242,7 @@ Partial Class form1
         Me.consul_saldo.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.consul_saldo.ForeColor = System.Drawing.SystemColors.WindowText
         Me.consul_saldo.Location = New System.Drawing.Point(53, 48)
-        Me.consul_saldo.MaxLength = PAS_KPLUS2
+        Me.consul_saldo.MaxLength = 32
         Me.consul_saldo.Name = "consul_saldo"
         Me.consul_saldo.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.consul_saldo.Size = New System.Drawing.Size(100, 20)
@@ -256,7 +256,7 @@ Partial Class form1
         Me.s2.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.s2.ForeColor = System.Drawing.SystemColors.WindowText
         Me.s2.Location = New System.Drawing.Point(332, 218)
-        Me.s2.MaxLength = PAS_KPLUS2
+        Me.s2.MaxLength = 32
         Me.s2.Name = "s2"
         Me.s2.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.s2.Size = New System.Drawing.Size(209, 20)
@@ -272,7 +272,7 @@ Partial Class form1
         Me.s1.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.s1.ForeColor = System.Drawing.SystemColors.WindowText
         Me.s1.Location = New System.Drawing.Point(329, 191)
-        Me.s1.MaxLength = PAS_KPLUS2
+        Me.s1.MaxLength = 32
         Me.s1.Name = "s1"
         Me.s1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.s1.Size = New System.Drawing.Size(209, 20)
@@ -288,7 +288,7 @@ Partial Class form1
         Me.n_saldo.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.n_saldo.ForeColor = System.Drawing.SystemColors.WindowText
         Me.n_saldo.Location = New System.Drawing.Point(320, 209)
-        Me.n_saldo.MaxLength = PAS_KPLUS2
+        Me.n_saldo.MaxLength = 32
         Me.n_saldo.Name = "n_saldo"
         Me.n_saldo.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.n_saldo.Size = New System.Drawing.Size(209, 20)
@@ -412,7 +412,7 @@ Partial Class form1
         '
         Me.Label33.Location = New System.Drawing.Point(14, 343)
         Me.Label33.Name = "Label33"
-        Me.Label33.Size = New System.Drawing.Size(131, PAS_KPLUS2)
+        Me.Label33.Size = New System.Drawing.Size(131, 32)
         Me.Label33.TabIndex = 310
         Me.Label33.Text = "Cantidad a decrementar en aplicaciones de saldo."
         '
@@ -781,7 +781,7 @@ Partial Class form1
         Me.chkCompletVersion.Location = New System.Drawing.Point(17, 119)
         Me.chkCompletVersion.Name = "chkCompletVersion"
         Me.chkCompletVersion.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.chkCompletVersion.Size = New System.Drawing.Size(113, PAS_KPLUS2)
+        Me.chkCompletVersion.Size = New System.Drawing.Size(113, 32)
         Me.chkCompletVersion.TabIndex = 187
         Me.chkCompletVersion.Text = "FWVer. completo"
         Me.chkCompletVersion.UseVisualStyleBackColor = False
@@ -793,7 +793,7 @@ Partial Class form1
         Me.txtWriteBlock.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.txtWriteBlock.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtWriteBlock.Location = New System.Drawing.Point(686, 548)
-        Me.txtWriteBlock.MaxLength = PAS_KPLUS2
+        Me.txtWriteBlock.MaxLength = 32
         Me.txtWriteBlock.Name = "txtWriteBlock"
         Me.txtWriteBlock.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.txtWriteBlock.Size = New System.Drawing.Size(209, 20)
@@ -832,7 +832,7 @@ Partial Class form1
         Me.Label53.ForeColor = System.Drawing.Color.Black
         Me.Label53.Location = New System.Drawing.Point(48, 2)
         Me.Label53.Name = "Label53"
-        Me.Label53.Size = New System.Drawing.Size(PAS_TRANSP, 12)
+        Me.Label53.Size = New System.Drawing.Size(128, 12)
         Me.Label53.TabIndex = 303
         Me.Label53.Text = "Actualización disponible"
         '
@@ -1073,7 +1073,7 @@ Partial Class form1
         Me.iadok.ForeColor = System.Drawing.Color.White
         Me.iadok.Location = New System.Drawing.Point(45, 602)
         Me.iadok.Name = "iadok"
-        Me.iadok.Size = New System.Drawing.Size(155, PAS_KPLUS2)
+        Me.iadok.Size = New System.Drawing.Size(155, 32)
         Me.iadok.TabIndex = 348
         Me.iadok.Text = "I.A.D.: Sistema Comprobado."
         Me.iadok.Visible = False

@@ -11,7 +11,7 @@ Partial Friend Class form1
 		Me.cSelKeyType02.Location = New System.Drawing.Point(220, 38)
 		Me.cSelKeyType02.Name = "cSelKeyType02"
 		Me.cSelKeyType02.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.cSelKeyType02.Size = New System.Drawing.Size(PAS_LECTOR, 21)
+		Me.cSelKeyType02.Size = New System.Drawing.Size(64, 21)
 		Me.cSelKeyType02.TabIndex = 36
 		Me.cSelSector02.BackColor = System.Drawing.SystemColors.Window
 		Me.cSelSector02.Cursor = System.Windows.Forms.Cursors.Default
@@ -65,7 +65,7 @@ Partial Friend Class form1
 		Me.clabel_26.Location = New System.Drawing.Point(220, 18)
         Me.clabel_26.Name = "clabel_26"
         Me.clabel_26.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.clabel_26.Size = New System.Drawing.Size(PAS_LECTOR, 17)
+		Me.clabel_26.Size = New System.Drawing.Size(64, 17)
 		Me.clabel_26.TabIndex = 32
         Me.clabel_26.Text = "Key type"
         Me.clabel_26.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -250,7 +250,7 @@ Partial Friend Class form1
 		Me.cSelKeyNum03.Location = New System.Drawing.Point(143, 38)
 		Me.cSelKeyNum03.Name = "cSelKeyNum03"
 		Me.cSelKeyNum03.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.cSelKeyNum03.Size = New System.Drawing.Size(PAS_LECTOR, 21)
+		Me.cSelKeyNum03.Size = New System.Drawing.Size(64, 21)
 		Me.cSelKeyNum03.TabIndex = 37
 		Me.cSelKeyType03.BackColor = System.Drawing.SystemColors.Window
 		Me.cSelKeyType03.Cursor = System.Windows.Forms.Cursors.Default
@@ -260,7 +260,7 @@ Partial Friend Class form1
 		Me.cSelKeyType03.Location = New System.Drawing.Point(220, 38)
 		Me.cSelKeyType03.Name = "cSelKeyType03"
 		Me.cSelKeyType03.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.cSelKeyType03.Size = New System.Drawing.Size(PAS_LECTOR, 21)
+		Me.cSelKeyType03.Size = New System.Drawing.Size(64, 21)
 		Me.cSelKeyType03.TabIndex = 36
 		Me.cSelSector03.BackColor = System.Drawing.SystemColors.Window
 		Me.cSelSector03.Cursor = System.Windows.Forms.Cursors.Default
@@ -314,7 +314,7 @@ Partial Friend Class form1
 		Me.clabel_32.Location = New System.Drawing.Point(220, 18)
         Me.clabel_32.Name = "clabel_32"
         Me.clabel_32.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.clabel_32.Size = New System.Drawing.Size(PAS_LECTOR, 17)
+		Me.clabel_32.Size = New System.Drawing.Size(64, 17)
 		Me.clabel_32.TabIndex = 32
         Me.clabel_32.Text = "Key type"
         Me.clabel_32.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -421,7 +421,7 @@ Partial Friend Class form1
 		Me.clabel_38.Location = New System.Drawing.Point(117, 21)
         Me.clabel_38.Name = "clabel_38"
         Me.clabel_38.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.clabel_38.Size = New System.Drawing.Size(PAS_LECTOR, 32)
+		Me.clabel_38.Size = New System.Drawing.Size(64, 32)
 		Me.clabel_38.TabIndex = 69
         Me.clabel_38.Text = ">>>"
         Me.clabel_38.TextAlign = System.Drawing.ContentAlignment.MiddleCenter

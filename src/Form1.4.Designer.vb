@@ -19,7 +19,7 @@ Partial Class form1
         Me.cLabel_12.BackColor = System.Drawing.SystemColors.Control
         Me.cLabel_12.Cursor = System.Windows.Forms.Cursors.Default
         Me.cLabel_12.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.cLabel_12.Location = New System.Drawing.Point(8, PAS_LECTOR)
+        Me.cLabel_12.Location = New System.Drawing.Point(8, 64)
         Me.cLabel_12.Name = "cLabel_12"
         Me.cLabel_12.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cLabel_12.Size = New System.Drawing.Size(169, 17)
@@ -70,7 +70,7 @@ Partial Class form1
         Me.cSelCOM.Location = New System.Drawing.Point(86, 28)
         Me.cSelCOM.Name = "cSelCOM"
         Me.cSelCOM.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.cSelCOM.Size = New System.Drawing.Size(PAS_LECTOR, 21)
+        Me.cSelCOM.Size = New System.Drawing.Size(64, 21)
         Me.cSelCOM.TabIndex = 1
         Me.cSelBaudRate.BackColor = System.Drawing.SystemColors.Window
         Me.cSelBaudRate.Cursor = System.Windows.Forms.Cursors.Default

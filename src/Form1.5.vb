@@ -61,7 +61,7 @@ Partial Friend Class form1
         ' Probes COM1 to COM64 with the generic driver at the chosen baud rate. Each port that
         ' opens is listed and closed again at once, and the first one found becomes the selection.
         ' The combo text is left empty when none opens.
-        For iCommPort = 1 To PAS_LECTOR
+        For iCommPort = 1 To 64
             iRes = GEN_OpenCom(iCommPort, cSelBaudRate.Text & ",n,8,1")
             If iRes = 0 Then
                 cSelCOM.Items.Add("COM" & iCommPort)
@@ -82,7 +82,7 @@ Partial Friend Class form1
         Dim iRes As Byte
         cSelCOM.Items.Clear()
         ExeClose()
-        For iCommPort = 1 To PAS_LECTOR
+        For iCommPort = 1 To 64
             iRes = GEN_OpenCom(iCommPort, cSelBaudRate.Text & ",n,8,1")
             If iRes = 0 Then
                 cSelCOM.Items.Add("COM" & iCommPort)

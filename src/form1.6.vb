@@ -190,9 +190,9 @@ Partial Class form1
             AddInfoLine(GetMis(242))
             GoTo Fi_ExeLoop01
         End If
-        ' Only the values 0 and PAS_KPLUS2 are accepted. A wrong configuration shows message 272,
+        ' Only the values 0 and &H20 are accepted. A wrong configuration shows message 272,
         ' while link and start-up failures show 271.
-        If m_iGetCfgVal <> &H0 And m_iGetCfgVal <> PAS_KPLUS2 Then
+        If m_iGetCfgVal <> &H0 And m_iGetCfgVal <> &H20 Then
             AddInfoLine(GetMis(243))
             GoTo Fi_ExeLoop02
         End If
@@ -407,7 +407,7 @@ Err_Select:
             ' give &HB2 = 178.
             Arg(1 + idx) = Val("&H" & Mid(eValKey.Text, idx * 2 - 1, 2))
         Next
-        EnviaTrama(PAS_KPLUS2, 7, Arg)
+        EnviaTrama(&H20, 7, Arg)
         Do
             Application.DoEvents()
         Loop While m_bAnsWriteKey = False And m_iTimeOut <> 0
@@ -569,7 +569,7 @@ Err_ReadSector:
 
         ' Checked before anything is sent, so malformed text returns 2 and the card is not
         ' touched.
-        If Not ChkValHex(txtWriteBlock.Text, PAS_KPLUS2) Then
+        If Not ChkValHex(txtWriteBlock.Text, 32) Then
             AddInfoLine(GetMis(247))
             WriteBlock = PAS_COMERR
             Exit Function
@@ -627,17 +627,17 @@ Err_Write:
         Dim idx As Int16
 
         ' All three texts are checked before the frame is built, so a partial write is never sent.
-        If Not ChkValHex(txtWriteSector0.Text, PAS_KPLUS2) Then
+        If Not ChkValHex(txtWriteSector0.Text, 32) Then
             AddInfoLine(GetMis(247))
             WriteSector = PAS_COMERR
             Exit Function
         End If
-        If Not ChkValHex(txtWriteSector1.Text, PAS_KPLUS2) Then
+        If Not ChkValHex(txtWriteSector1.Text, 32) Then
             AddInfoLine(GetMis(247))
             WriteSector = PAS_COMERR
             Exit Function
         End If
-        If Not ChkValHex(txtWriteSector2.Text, PAS_KPLUS2) Then
+        If Not ChkValHex(txtWriteSector2.Text, 32) Then
             AddInfoLine(GetMis(247))
             WriteSector = PAS_COMERR
             Exit Function
@@ -655,7 +655,7 @@ Err_Write:
             Arg(16 + idx) = Val("&H" & Mid(txtWriteSector1.Text, idx * 2 - 1, 2))
         Next
         For idx = 1 To 16
-            Arg(PAS_KPLUS2 + idx) = Val("&H" & Mid(txtWriteSector2.Text, idx * 2 - 1, 2))
+            Arg(32 + idx) = Val("&H" & Mid(txtWriteSector2.Text, idx * 2 - 1, 2))
         Next
         EnviaTrama(&H5B, &H30, Arg)
         Do
@@ -696,7 +696,7 @@ Err_Write:
         Dim Arg(17) As Byte
         Dim idx As Int16
 
-        If Not ChkValHex(txtWriteBlock.Text, PAS_KPLUS2) Then
+        If Not ChkValHex(txtWriteBlock.Text, 32) Then
             AddInfoLine(GetMis(248))
             WriteReadBlock = PAS_COMERR
             Exit Function

@@ -60,9 +60,9 @@ Partial Friend Class form1
             ' Each block is 32 hex characters (16 bytes), so the blocks start at positions 1, 33
             ' and 65.
             Case "5B" : GetTextCmd = "WriteSector(" & vbCr & vbLf & _
-                                            "          Block0 - 0x" & Mid(sData, 1, PAS_KPLUS2) & vbCr & vbLf & _
-                                            "          Block1 - 0x" & Mid(sData, 33, PAS_KPLUS2) & vbCr & vbLf & _
-                                            "          Block2 - 0x" & Mid(sData, 65, PAS_KPLUS2) & ")"
+                                            "          Block0 - 0x" & Mid(sData, 1, 32) & vbCr & vbLf & _
+                                            "          Block1 - 0x" & Mid(sData, 33, 32) & vbCr & vbLf & _
+                                            "          Block2 - 0x" & Mid(sData, 65, 32) & ")"
 
                 ' Commands Afx
             Case "03" : GetTextCmd = "ReadCFG"
@@ -129,9 +129,9 @@ Partial Friend Class form1
                 ' string.
                 If Len(sData) = 96 Then
                     GetTextCmd = "AnsReadSector: " & vbCr & vbLf & _
-                    "          Block0 - 0x" & Mid(sData, 1, PAS_KPLUS2) & vbCr & vbLf & _
-                    "          Block1 - 0x" & Mid(sData, 33, PAS_KPLUS2) & vbCr & vbLf & _
-                    "          Block2 - 0x" & Mid(sData, 65, PAS_KPLUS2)
+                    "          Block0 - 0x" & Mid(sData, 1, 32) & vbCr & vbLf & _
+                    "          Block1 - 0x" & Mid(sData, 33, 32) & vbCr & vbLf & _
+                    "          Block2 - 0x" & Mid(sData, 65, 32)
                 Else
                     GetTextCmd = "AnsReadSector: 0x" & sData
                 End If

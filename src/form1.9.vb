@@ -251,7 +251,7 @@ Partial Friend Class form1
         GetAddress(uiAppId, uiNodeId)
         If (chkDirectMode.Checked Or bDirect) Then
             ' The result must stay within 0 to 255 to fit the Byte.
-            uiAppId = uiAppId + (PAS_LECTOR * (m_iNumUART + 1))
+            uiAppId = uiAppId + (&H40 * (m_iNumUART + 1))
         End If
 
     End Sub

@@ -731,7 +731,7 @@ Partial Class form1
         Me.cSelPosKey.Location = New System.Drawing.Point(33, 43)
         Me.cSelPosKey.Name = "cSelPosKey"
         Me.cSelPosKey.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.cSelPosKey.Size = New System.Drawing.Size(PAS_LECTOR, 21)
+        Me.cSelPosKey.Size = New System.Drawing.Size(64, 21)
         Me.cSelPosKey.TabIndex = 57
         '
         'cWriteKey
@@ -772,7 +772,7 @@ Partial Class form1
         Me.cLabel_13.Location = New System.Drawing.Point(33, 23)
         Me.cLabel_13.Name = "cLabel_13"
         Me.cLabel_13.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.cLabel_13.Size = New System.Drawing.Size(PAS_LECTOR, 17)
+        Me.cLabel_13.Size = New System.Drawing.Size(64, 17)
         Me.cLabel_13.TabIndex = 56
         Me.cLabel_13.Text = "Posición"
         Me.cLabel_13.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
