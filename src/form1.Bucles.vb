@@ -279,7 +279,6 @@ FiBucleOk_02:
     Private Function WaitCard() As Byte
         Const PAS_FINAUTOLOOP As Integer = 255
 
-        Dim bRes As Byte
         Dim i As Int16
         Dim sTxt As String
 
@@ -382,9 +381,6 @@ Err_Select:
     End Function
 
     Private Function WriteKey() As Byte
-        Const PAS_FINAUTOLOOP As Integer = 255
-        Const PAS_FINPROCESO As Byte = 0
-        Const PAS_NOCARD As Byte = 1
         Const PAS_COMERR As Byte = 2
 
         Dim Arg(17) As Byte

@@ -38,11 +38,10 @@ Partial Friend Class form1
 
     Public m_bUseBioNet As Boolean
 
-    Friend WithEvents a_6 As System.Windows.Forms.TextBox
-    Public WithEvents eValKey As System.Windows.Forms.TextBox
-    Friend WithEvents txtsalval As System.Windows.Forms.TextBox
-
 #Region "Communications Functions"
+    'VARIABLES MODIFICAR -------------------------------------------
+    Private WithEvents m_oSerialCom As KNet.SerialCom
+    'VARIABLES MODIFICAR -------------------------------------------
     Dim WithEvents m_oTCPclient As KNet.TCPClient
 
     Public WithEvents BioKSP As KNet.BioKSP
@@ -661,7 +660,7 @@ Err:
         End If
         sNotSaldo = Mid(infof, 7, 2) + Mid(infof, 5, 2) + Mid(infof, 3, 2) + Mid(infof, 1, 2)
         ' formatea la opcion en uno o dos digitos
-        valop = CInt((Val(1) * 4) + 2)
+        valop = 1 * 4 + 2
         ' valop is 1 * 4 + 2 = 6, so sOp is "06".
         sOp = Hex(valop)
         While Len(sOp) < 2
@@ -685,7 +684,7 @@ Err:
         infotot = (infobool & sNotSaldo & infobool & sOp & sNotOp & sOp & sNotOp)
         s1.Text = (infotot)
         ' formatea la opcion en uno o dos digitos
-        valop = CInt((Val(1) * 4) + 1)
+        valop = 1 * 4 + 1
         ' Same layout with valop 1 * 4 + 1 = 5, which gives the tail "05FA05FA".
         sOp = Hex(valop)
         While Len(sOp) < 2

@@ -356,8 +356,8 @@ Partial Class form1
     Friend WithEvents u_5 As System.Windows.Forms.Label
     Public WithEvents cBravero As System.Windows.Forms.Label
 
-    'VARIABLES MODIFICAR -------------------------------------------
-    Private WithEvents m_oSerialCom As KNet.SerialCom
-    'VARIABLES MODIFICAR -------------------------------------------
-
+    Friend WithEvents a_6 As System.Windows.Forms.TextBox
+    Public WithEvents eValKey As System.Windows.Forms.TextBox
+    Friend WithEvents txtsalval As System.Windows.Forms.TextBox
+    Public WithEvents cWriteKey As System.Windows.Forms.Button
 End Class

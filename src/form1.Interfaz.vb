@@ -17,10 +17,8 @@ Partial Friend Class form1
     Public m_bEnableButtons As Boolean
     Private m_iNumIdioma As Short 'Número de idioma que se esta utilizando
 
-    Public WithEvents cWriteKey As System.Windows.Forms.Button
-
     'Inicializa el modo passthrough
-    Private Function IniTipPas() As Boolean
+    Private Sub IniTipPas()
         ' Takes the text from the sixth character on. "UART 2" gives 2, and text with no number
         ' gives 0.
         m_iNumUART = CByte(Val(Mid(cSelBioPort.Text, 6)))
@@ -33,7 +31,7 @@ Partial Friend Class form1
         If Strings.Left(cSelMode.Text, 3) = "0x2" Then
             m_iTipPas = PAS_KPLUS2
         End If
-    End Function
+    End Sub
     ' Text box postwrite
     Public Sub AddInfoLine(ByRef strLine As String)
         If Me Is Nothing = False Then
@@ -97,11 +95,9 @@ Partial Friend Class form1
     ''' </summary>
     Private Function CalcCRC(ByRef sTrama As String) As String
         Dim i As Short
-        Dim c As Short
         Dim ucLRC As Short
         ucLRC = 0
-        c = 1
-        For i = c To Len(sTrama) Step 2
+        For i = 1 To Len(sTrama) Step 2
             ' Adds the text as hex byte pairs, modulo 256. For example, "0102FF" gives 1 + 2 + 255
             ' = 258, and 258 mod 256 = 2. If the length is odd, the last character is read as a
             ' single hex digit.

@@ -304,7 +304,7 @@ Partial Friend Class frmCALRAZOCfg
         Try
             ' Red marks a box whose edited value differs from the last value read from or accepted
             ' by the device.
-            If Val(ValBox.Text) <> CType(m_iValCfg(iNumBox), Integer) Then
+            If Val(ValBox.Text) <> m_iValCfg(iNumBox) Then
                 ValBox.ForeColor = Color.Red
             Else
                 ValBox.ForeColor = Color.Black
