@@ -60,97 +60,97 @@ Partial Friend Class frmCALRAZOCfg
         cLabel_00.Text = frmDemo.GetMis(INI_MIS_LABEL)
 		' Labels take consecutive messages after INI_MIS_LABEL, 285 for label 00 through 295 for
 		' label 10.
-		cLabel_01.Text = frmDemo.GetMis(286)
-		cLabel_02.Text = frmDemo.GetMis(287)
-		cLabel_03.Text = frmDemo.GetMis(288)
-		cLabel_04.Text = frmDemo.GetMis(289)
-		cLabel_05.Text = frmDemo.GetMis(290)
-		cLabel_06.Text = frmDemo.GetMis(291)
-		cLabel_07.Text = frmDemo.GetMis(292)
-		cLabel_08.Text = frmDemo.GetMis(293)
-		cLabel_09.Text = frmDemo.GetMis(294)
-		cLabel_10.Text = frmDemo.GetMis(295)
+		cLabel_01.Text = frmDemo.GetMis(INI_MIS_LABEL + 1)
+		cLabel_02.Text = frmDemo.GetMis(INI_MIS_LABEL + 2)
+		cLabel_03.Text = frmDemo.GetMis(INI_MIS_LABEL + 3)
+		cLabel_04.Text = frmDemo.GetMis(INI_MIS_LABEL + 4)
+		cLabel_05.Text = frmDemo.GetMis(INI_MIS_LABEL + 5)
+		cLabel_06.Text = frmDemo.GetMis(INI_MIS_LABEL + 6)
+		cLabel_07.Text = frmDemo.GetMis(INI_MIS_LABEL + 7)
+		cLabel_08.Text = frmDemo.GetMis(INI_MIS_LABEL + 8)
+		cLabel_09.Text = frmDemo.GetMis(INI_MIS_LABEL + 9)
+		cLabel_10.Text = frmDemo.GetMis(INI_MIS_LABEL + 10)
 		
 		' Textos de los frames
         cFrame_00.Text = frmDemo.GetMis(INI_MIS_FRAME)
         ' Frames follow INI_MIS_FRAME in order, 300 for frame 00 through 305 for frame 05.
-        cFrame_01.Text = frmDemo.GetMis(301)
-        cFrame_02.Text = frmDemo.GetMis(302)
-        cFrame_03.Text = frmDemo.GetMis(303)
-        cFrame_04.Text = frmDemo.GetMis(304)
-        cFrame_05.Text = frmDemo.GetMis(305)
+        cFrame_01.Text = frmDemo.GetMis(INI_MIS_FRAME + 1)
+        cFrame_02.Text = frmDemo.GetMis(INI_MIS_FRAME + 2)
+        cFrame_03.Text = frmDemo.GetMis(INI_MIS_FRAME + 3)
+        cFrame_04.Text = frmDemo.GetMis(INI_MIS_FRAME + 4)
+        cFrame_05.Text = frmDemo.GetMis(INI_MIS_FRAME + 5)
 		
 		'Pestañas
 		SSTab1.TabPages.Item(0).Text = frmDemo.GetMis(INI_MIS_TAB)
 		' The tab control must have at least three pages, or these indexes raise
 		' ArgumentOutOfRangeException.
-		SSTab1.TabPages.Item(1).Text = frmDemo.GetMis(311)
-		SSTab1.TabPages.Item(2).Text = frmDemo.GetMis(312)
+		SSTab1.TabPages.Item(1).Text = frmDemo.GetMis(INI_MIS_TAB + 1)
+		SSTab1.TabPages.Item(2).Text = frmDemo.GetMis(INI_MIS_TAB + 2)
 		
 		' Botones
 		cmdGetCfg.Text = frmDemo.GetMis(INI_MIS_CMD)
 		' Buttons take consecutive messages after INI_MIS_CMD, 315 through 326.
-		cmdFacCfg.Text = frmDemo.GetMis(316)
-		cmdApplyCfg.Text = frmDemo.GetMis(317)
-		cSetSecurityLevel.Text = frmDemo.GetMis(318)
-		cmdActivateDigOut.Text = frmDemo.GetMis(319)
-		cmdSwitchDigOutOn.Text = frmDemo.GetMis(320)
-		cmdSwitchDigOutOff.Text = frmDemo.GetMis(321)
-		cmdActivateRelay.Text = frmDemo.GetMis(322)
-		cmdSwitchRelayOn.Text = frmDemo.GetMis(323)
-		cmdSwitchRelayOff.Text = frmDemo.GetMis(324)
-		cProgramar.Text = frmDemo.GetMis(325)
-		cLeer.Text = frmDemo.GetMis(326)
+		cmdFacCfg.Text = frmDemo.GetMis(INI_MIS_CMD + 1)
+		cmdApplyCfg.Text = frmDemo.GetMis(INI_MIS_CMD + 2)
+		cSetSecurityLevel.Text = frmDemo.GetMis(INI_MIS_CMD + 3)
+		cmdActivateDigOut.Text = frmDemo.GetMis(INI_MIS_CMD + 4)
+		cmdSwitchDigOutOn.Text = frmDemo.GetMis(INI_MIS_CMD + 5)
+		cmdSwitchDigOutOff.Text = frmDemo.GetMis(INI_MIS_CMD + 6)
+		cmdActivateRelay.Text = frmDemo.GetMis(INI_MIS_CMD + 7)
+		cmdSwitchRelayOn.Text = frmDemo.GetMis(INI_MIS_CMD + 8)
+		cmdSwitchRelayOff.Text = frmDemo.GetMis(INI_MIS_CMD + 9)
+		cProgramar.Text = frmDemo.GetMis(INI_MIS_CMD + 10)
+		cLeer.Text = frmDemo.GetMis(INI_MIS_CMD + 11)
 		
 		' Asocia botones de configuracion
 		For nInd = 1 To 30
 			' Indexes run 1 to 30, and all thirty edit buttons share one caption.
-			GetButtonCfg(nInd).Text = frmDemo.GetMis(327)
+			GetButtonCfg(nInd).Text = frmDemo.GetMis(INI_MIS_CMD + 12)
 		Next nInd
 		
 		' Botones del cuadro de configuracion del nodo coordinador
-		cmdReadCfgRF.Text = frmDemo.GetMis(328)
-		cmdWriteCfgRF.Text = frmDemo.GetMis(329)
+		cmdReadCfgRF.Text = frmDemo.GetMis(INI_MIS_CMD + 13)
+		cmdWriteCfgRF.Text = frmDemo.GetMis(INI_MIS_CMD + 14)
 		
 		' Tool tips
 		' Pestaña 0
 		m_oToolTip.SetToolTip(cmdGetCfg, frmDemo.GetMis(INI_MIS_TIP_CMD))
-		m_oToolTip.SetToolTip(cmdFacCfg, frmDemo.GetMis(346))
-		m_oToolTip.SetToolTip(cmdApplyCfg, frmDemo.GetMis(347))
-		m_oToolTip.SetToolTip(cSetSecurityLevel, frmDemo.GetMis(348))
-		m_oToolTip.SetToolTip(cmdActivateDigOut, frmDemo.GetMis(349))
-		m_oToolTip.SetToolTip(cmdSwitchDigOutOn, frmDemo.GetMis(350))
-		m_oToolTip.SetToolTip(cmdSwitchDigOutOff, frmDemo.GetMis(351))
-		m_oToolTip.SetToolTip(cmdActivateRelay, frmDemo.GetMis(352))
-		m_oToolTip.SetToolTip(cmdSwitchRelayOn, frmDemo.GetMis(353))
-		m_oToolTip.SetToolTip(cmdSwitchRelayOff, frmDemo.GetMis(354))
-		m_oToolTip.SetToolTip(cProgramar, frmDemo.GetMis(355))
-		m_oToolTip.SetToolTip(cLeer, frmDemo.GetMis(356))
+		m_oToolTip.SetToolTip(cmdFacCfg, frmDemo.GetMis(INI_MIS_TIP_CMD + 1))
+		m_oToolTip.SetToolTip(cmdApplyCfg, frmDemo.GetMis(INI_MIS_TIP_CMD + 2))
+		m_oToolTip.SetToolTip(cSetSecurityLevel, frmDemo.GetMis(INI_MIS_TIP_CMD + 3))
+		m_oToolTip.SetToolTip(cmdActivateDigOut, frmDemo.GetMis(INI_MIS_TIP_CMD + 4))
+		m_oToolTip.SetToolTip(cmdSwitchDigOutOn, frmDemo.GetMis(INI_MIS_TIP_CMD + 5))
+		m_oToolTip.SetToolTip(cmdSwitchDigOutOff, frmDemo.GetMis(INI_MIS_TIP_CMD + 6))
+		m_oToolTip.SetToolTip(cmdActivateRelay, frmDemo.GetMis(INI_MIS_TIP_CMD + 7))
+		m_oToolTip.SetToolTip(cmdSwitchRelayOn, frmDemo.GetMis(INI_MIS_TIP_CMD + 8))
+		m_oToolTip.SetToolTip(cmdSwitchRelayOff, frmDemo.GetMis(INI_MIS_TIP_CMD + 9))
+		m_oToolTip.SetToolTip(cProgramar, frmDemo.GetMis(INI_MIS_TIP_CMD + 10))
+		m_oToolTip.SetToolTip(cLeer, frmDemo.GetMis(INI_MIS_TIP_CMD + 11))
 		' Botones de edicion
 		For nInd = 1 To 30
-			m_oToolTip.SetToolTip(GetButtonCfg(nInd), frmDemo.GetMis(357))
+			m_oToolTip.SetToolTip(GetButtonCfg(nInd), frmDemo.GetMis(INI_MIS_TIP_CMD + 12))
 		Next nInd
 		' Pestaña 2
-		m_oToolTip.SetToolTip(cmdReadCfgRF, frmDemo.GetMis(358))
-		m_oToolTip.SetToolTip(cmdWriteCfgRF, frmDemo.GetMis(359))
+		m_oToolTip.SetToolTip(cmdReadCfgRF, frmDemo.GetMis(INI_MIS_TIP_CMD + 13))
+		m_oToolTip.SetToolTip(cmdWriteCfgRF, frmDemo.GetMis(INI_MIS_TIP_CMD + 14))
 		
 		' Edit boxes de credenciales
 		m_oToolTip.SetToolTip(eSecLevel, frmDemo.GetMis(INI_MIS_TIP_EDIT))
-		m_oToolTip.SetToolTip(eSecPass, frmDemo.GetMis(366))
+		m_oToolTip.SetToolTip(eSecPass, frmDemo.GetMis(INI_MIS_TIP_EDIT + 1))
 		
 		' Edit boxes de los canales de salida digital y relevadores
-		m_oToolTip.SetToolTip(txtOutNum, frmDemo.GetMis(367))
-		m_oToolTip.SetToolTip(txtOutTime, frmDemo.GetMis(368))
-		m_oToolTip.SetToolTip(txtRelNum, frmDemo.GetMis(369))
-		m_oToolTip.SetToolTip(txtRelTime, frmDemo.GetMis(370))
+		m_oToolTip.SetToolTip(txtOutNum, frmDemo.GetMis(INI_MIS_TIP_EDIT + 2))
+		m_oToolTip.SetToolTip(txtOutTime, frmDemo.GetMis(INI_MIS_TIP_EDIT + 3))
+		m_oToolTip.SetToolTip(txtRelNum, frmDemo.GetMis(INI_MIS_TIP_EDIT + 4))
+		m_oToolTip.SetToolTip(txtRelTime, frmDemo.GetMis(INI_MIS_TIP_EDIT + 5))
 		
 		' Cuadros de estado de la ultima configuracion aplicada
-		m_oToolTip.SetToolTip(txtStatus1, frmDemo.GetMis(371))
-		m_oToolTip.SetToolTip(txtStatus2, frmDemo.GetMis(372))
+		m_oToolTip.SetToolTip(txtStatus1, frmDemo.GetMis(INI_MIS_TIP_EDIT + 6))
+		m_oToolTip.SetToolTip(txtStatus2, frmDemo.GetMis(INI_MIS_TIP_EDIT + 7))
 		
 		' Cuadro de configuracion de nodo coordinador
-        m_oToolTip.SetToolTip(txtRF_Gan, frmDemo.GetMis(373))
-        m_oToolTip.SetToolTip(txtRF_TOut, frmDemo.GetMis(374))
+        m_oToolTip.SetToolTip(txtRF_Gan, frmDemo.GetMis(INI_MIS_TIP_EDIT + 8))
+        m_oToolTip.SetToolTip(txtRF_TOut, frmDemo.GetMis(INI_MIS_TIP_EDIT + 9))
 
         ' Parameter n reads label message 380 + n - 1 and tooltip message 415 + n - 1, so n = 30
         ' gives 409 and 444.
