@@ -70,7 +70,7 @@ Partial Friend Class form1
             ' added for OnRxChar to find the frame; in transparent mode the data must carry them
             ' already.
             If m_iTipPas <> PAS_TRANSP Then
-                Data = Chr(2) & Data & Chr(3)
+                Data = STX & Data & ETX
             End If
             For i As Int16 = 1 To Len(Data)
                 OnRxChar(Mid(Data, i, 1))
@@ -81,7 +81,7 @@ Partial Friend Class form1
 
     Private Sub BioNET_OnTrack(ByVal Track As String) Handles BioNET.OnTrack
         ' Track data is always wrapped, whatever the mode.
-        Track = Chr(2) & Track & Chr(3)
+        Track = STX & Track & ETX
         For i As Int16 = 1 To Len(Track)
             OnRxChar(Mid(Track, i, 1))
         Next
@@ -352,7 +352,7 @@ Partial Friend Class form1
 
         If NumUART = m_iNumUART And Ins = ">>" Then
             If m_iTipPas <> PAS_TRANSP Then
-                Data = Chr(2) & Data & Chr(3)
+                Data = STX & Data & ETX
             End If
             For i As Int16 = 1 To Len(Data)
                 OnRxChar(Mid(Data, i, 1))
@@ -364,7 +364,7 @@ Partial Friend Class form1
 
     Private Sub BioKSP_OnTrack(ByVal uiAppId As Byte, ByVal uiNodeId As Byte, ByVal Track As String) Handles BioKSP.OnTrack
 
-        Track = Chr(2) & Track & Chr(3)
+        Track = STX & Track & ETX
         For i As Int16 = 1 To Len(Track)
             OnRxChar(Mid(Track, i, 1))
         Next
@@ -539,7 +539,7 @@ Partial Friend Class form1
     Private Sub OnRxChar(ByRef sData As String)
         ' STX opens a frame only while m_ucKP2_Timeout is zero; inside a frame a 02 byte is plain
         ' data. Characters that arrive while idle are appended but thrown away by the next STX.
-        If (sData = Chr(2) And m_ucKP2_Timeout = 0) Then
+        If (sData = STX And m_ucKP2_Timeout = 0) Then
             m_sDataCom = sData
             m_iDataLen = 4
             m_ucKP2_Timeout = 5
