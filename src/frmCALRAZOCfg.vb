@@ -2,43 +2,6 @@ Imports System.Timers
 Partial Friend Class frmCALRAZOCfg
     Inherits System.Windows.Forms.Form
 
-#Region "Código generado por el Diseñador de Windows Forms "
-    Public WithEvents lParCfg_25 As System.Windows.Forms.Label
-#End Region 
-	Public WithEvents SSTab1 As System.Windows.Forms.TabControl
-    Public WithEvents _SSTab1_TabPage0 As System.Windows.Forms.TabPage
-    Public WithEvents cFrame_01 As GroupBox
-    Public WithEvents cSetSecurityLevel As System.Windows.Forms.Button
-    Public WithEvents eSecLevel As System.Windows.Forms.TextBox
-    Public WithEvents eSecPass As System.Windows.Forms.TextBox
-    Public WithEvents cLabel_00 As System.Windows.Forms.Label
-    Public WithEvents cLabel_01 As System.Windows.Forms.Label
-    Public WithEvents cFrame_00 As GroupBox
-    Public WithEvents lParCfg_24 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_23 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_22 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_21 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_20 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_19 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_18 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_17 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_16 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_15 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_14 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_13 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_12 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_11 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_10 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_09 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_08 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_07 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_06 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_05 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_04 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_03 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_02 As System.Windows.Forms.Label
-    Public WithEvents lParCfg_01 As System.Windows.Forms.Label
-
 	Private WithEvents m_oTimer As Timers.Timer
     Private Sub frmConfig_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         frmDemo = form1
